@@ -1,0 +1,64 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents VREV_OFF_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents VREV_ON_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents APC_grp As System.Windows.Forms.GroupBox
+    Friend WithEvents Reset_button As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents VGAIN_numeric As System.Windows.Forms.NumericUpDown
+    Friend WithEvents HGAIN_numeric As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Gamma_Combo As System.Windows.Forms.ComboBox
+    Friend WithEvents Priority_grp As System.Windows.Forms.GroupBox
+    Friend WithEvents AGC_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Sense_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents freeze_combo As System.Windows.Forms.ComboBox
+    Friend WithEvents Freeze_grp As System.Windows.Forms.GroupBox
+    Friend WithEvents Freeze_on_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Freeze_Off_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Highlight_numeric As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Config_Save_button As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents DeepSky_button As System.Windows.Forms.Button
+    Friend WithEvents UserDef_Button As System.Windows.Forms.Button
+    Friend WithEvents Solar_Button As System.Windows.Forms.Button
+    Friend WithEvents Moon_Button As System.Windows.Forms.Button
+    Friend WithEvents Planetary_Button As System.Windows.Forms.Button
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RectangleShape2 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents Mask_grp As System.Windows.Forms.GroupBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents MaskD_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents MaskC_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents MaskB_Check As System.Windows.Forms.CheckBox
+    Friend WithEvents MaskA_check As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LOC_BR_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents LOC_TR_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Loc_label As System.Windows.Forms.Label
+    Friend WithEvents LOC_BL_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Loc_TL_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RectangleShape1 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents Text_in As System.Windows.Forms.TextBox
+    Friend WithEvents Text_ON_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Text_OFF_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents Text_grp As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents loc2_br_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents loc2_tr_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents loc2_label As System.Windows.Forms.Label
+    Friend WithEvents loc2_bl_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents loc2_tl_radio As System.Windows.Forms.RadioButton
+    Friend WithEvents ShapeContainer4 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents RectangleShape4 As Microsoft.VisualBasic.PowerPacks.RectangleShape
+    Friend WithEvents Text2_in As System.Windows.Forms.TextBox
+    Friend WithEvents Text2_on_radio As System.Windows.Forms.RadioButton
+
+End Class

@@ -1,0 +1,407 @@
+namespace Ixvotix.VideoLab
+{
+//---------------------------------------------------------------------------
+[System.ComponentModel.ToolboxItem(false)]
+[System.ComponentModel.Description("Abstract base class for drawing layers.")]
+public class DrawBasicMarkersLayer : Ixvotix.SignalLab.DrawLayer
+{
+	private Vcl.VclPen __m_VCL_Pen;
+	private Ixvotix.SignalLab.DisplayBrush __m_VCL_Brush;
+	private Ixvotix.SignalLab.OptionalLabel __m_VCL_Labels;
+private class __T_VCL_TMP_STORAGE__ // tmp_storage
+{
+	public Vcl.VclTmpStorage<Ixvotix.SignalLab.DisplayMarkerShape> Shape;
+	public Vcl.VclTmpStorage<uint> Size;
+	public Vcl.VclTmpStorage<bool> Highlighted;
+	public Vcl.VclTmpStorage<System.Drawing.Color> HighlghtColor ;
+}
+private __T_VCL_TMP_STORAGE__ __VCL_TMP_Storage__ = null;
+
+public override bool Get_Has_Storage()
+{
+	bool VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Has_Storage = (__VCL_TMP_Storage__ != null);
+	return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Has_Storage;
+}
+
+public override void VCL_PopulateStorage(bool InvalidateHandle)
+{
+	if( __VCL_TMP_Storage__ == null )
+	{
+		__T_VCL_TMP_STORAGE__ tmp_storage = new __T_VCL_TMP_STORAGE__();
+		if( Get_Own_Handle() != 0 )
+		{
+			tmp_storage.Shape.Set( Shape );
+			tmp_storage.Size.Set( Size );
+			tmp_storage.Highlighted.Set( Highlighted );
+			System.Drawing.Color tmp_Highlghtc = HighlghtColor;
+			tmp_storage.HighlghtColor.Set( tmp_Highlghtc );
+		}
+		__VCL_TMP_Storage__ = tmp_storage;
+	}
+	base.VCL_PopulateStorage( InvalidateHandle );
+}
+
+public override void VCL_PopulateFromStorage()
+{
+	if( ( Get_Own_Handle() != 0 ) && ( __VCL_TMP_Storage__ != null ) )
+	{
+		__T_VCL_TMP_STORAGE__ tmp_storage = __VCL_TMP_Storage__;
+		__VCL_TMP_Storage__ = null;
+		if( tmp_storage.Shape.IsAssigned() ) Shape = tmp_storage.Shape.Get();
+		if( tmp_storage.Size.IsAssigned() ) Size = tmp_storage.Size.Get();
+		if( tmp_storage.Highlighted.IsAssigned() ) Highlighted = tmp_storage.Highlighted.Get();
+		if( tmp_storage.HighlghtColor.IsAssigned() ) { System.Drawing.Color tmp = tmp_storage.HighlghtColor.Get() ; HighlghtColor = tmp; }
+		var dispose = tmp_storage as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+	}
+	base.VCL_PopulateFromStorage();
+}
+
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Description("Specifies the pen settings to be used for the shape drawing.")]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+[System.ComponentModel.Browsable(true)]
+public Vcl.VclPen Pen
+{
+	get
+	{
+		Vcl.VclPen VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Pen = __m_VCL_Pen;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Pen;
+	}
+	set
+	{
+		Remove_VCL_Child( __m_VCL_Pen );
+		__m_VCL_Pen = new Vcl.VclPen(this, "Pen", value);
+	}
+}
+
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Description("Specifies the brush settings to be used for the marker drawing.")]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+[System.ComponentModel.Browsable(true)]
+public Ixvotix.SignalLab.DisplayBrush Brush
+{
+	get
+	{
+		Ixvotix.SignalLab.DisplayBrush VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Brus = __m_VCL_Brush;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Brus;
+	}
+	set
+	{
+		Remove_VCL_Child( __m_VCL_Brush );
+		__m_VCL_Brush = new Ixvotix.SignalLab.DisplayBrush(this, "Brush", value);
+	}
+}
+
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Description("Specifies the label settings to be used for the marker drawing.")]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+[System.ComponentModel.Browsable(true)]
+public Ixvotix.SignalLab.OptionalLabel Labels
+{
+	get
+	{
+		Ixvotix.SignalLab.OptionalLabel VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Labe = __m_VCL_Labels;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Labe;
+	}
+	set
+	{
+		Remove_VCL_Child( __m_VCL_Labels );
+		__m_VCL_Labels = new Ixvotix.SignalLab.OptionalLabel(this, "Labels", value);
+	}
+}
+
+[System.ComponentModel.DefaultValue((Ixvotix.SignalLab.DisplayMarkerShape) (4))]
+[System.ComponentModel.Browsable(true)]
+[System.ComponentModel.Description("Specifies the shape to be drawn.")]
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+public Ixvotix.SignalLab.DisplayMarkerShape Shape
+{
+	set
+	{
+		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )
+			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
+		if( __VCL_TMP_Storage__ != null ) __VCL_TMP_Storage__.Shape.Set( value ); else 
+		Vcl.Native.Access.VCL_SetIntegerProperty(Get_VCL_Handle(), "Shape", (int)value);
+	}
+}
+
+[System.ComponentModel.DefaultValue(5)]
+[System.ComponentModel.Browsable(true)]
+[System.ComponentModel.Description("Specifies the size to be used for the shape drawing.")]
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+public uint Size
+{
+	get
+	{
+		uint VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz;
+		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = __VCL_TMP_Storage__.Size.Get(); else 
+		if( Get_Own_Handle() != 0 )
+			{
+				uint tmp = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Size");
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = tmp;
+			}
+		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = 5;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz;
+	}
+	set
+	{
+		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )
+			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
+		if( __VCL_TMP_Storage__ != null ) __VCL_TMP_Storage__.Size.Set( value ); else 
+		Vcl.Native.Access.VCL_SetCardinalProperty(Get_VCL_Handle(), "Size", value);
+	}
+}
+
+[System.ComponentModel.DefaultValue((bool) (false))]
+[System.ComponentModel.Browsable(true)]
+[System.ComponentModel.Description("Specifies if the labels with be drawn as highlighted.")]
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+public bool Highlighted
+{
+	get
+	{
+		bool VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.Highlighted.Get(); else 
+		if( Get_Own_Handle() != 0 )
+			{
+				int tmp = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Highlighted");
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = (tmp != 0);
+			}
+		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = false;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+	}
+	set
+	{
+		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )
+			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
+		if( __VCL_TMP_Storage__ != null ) __VCL_TMP_Storage__.Highlighted.Set( value ); else 
+		Vcl.Native.Access.VCL_SetIntegerProperty(Get_VCL_Handle(), "Highlighted", (value ? 1 : 0));
+	}
+}
+
+[System.ComponentModel.DefaultValue((System.Drawing.KnownColor) (System.Drawing.KnownColor.Yellow))]
+[System.ComponentModel.Browsable(true)]
+[System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
+[System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
+[System.ComponentModel.Description("Specifies the highlighted color to be used for the marker drawing.")]
+public System.Drawing.Color HighlghtColor
+{
+	get
+	{
+		System.Drawing.Color VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.HighlghtColor.Get(); else 
+		if( Get_Own_Handle() != 0 )
+			{
+				int VCL_Temp_TvclColor_tmp = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "HighlghtColor");
+				System.Drawing.Color tmp = Vcl.Native.Access.GetFromColorVCL( VCL_Temp_TvclColor_tmp );
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = tmp;
+			}
+		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = System.Drawing.Color.Yellow;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+	}
+	set
+	{
+		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )
+			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
+		if( __VCL_TMP_Storage__ != null ) __VCL_TMP_Storage__.HighlghtColor.Set( value ); else 
+		{
+			int tmp = Vcl.Native.Access.GetVCLColor( value );
+			Vcl.Native.Access.VCL_SetIntegerProperty(Get_VCL_Handle(), "HighlghtColor", tmp);
+		}
+	}
+}
+
+//---------------------------------------------------------------------------
+public override void VCL_DestroyIntStorge()
+{
+	if( __VCL_TMP_Storage__ != null )
+	{
+		var dispose = __VCL_TMP_Storage__ as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+		__VCL_TMP_Storage__ = null;
+	}
+	__m_VCL_Pen.VCL_DestroyIntStorge();
+	__m_VCL_Brush.VCL_DestroyIntStorge();
+	__m_VCL_Labels.VCL_DestroyIntStorge();
+	base.VCL_DestroyIntStorge();
+}
+
+//---------------------------------------------------------------------------
+protected void _VCL_InitializeDefaults(bool FormInitSection, bool Opened)
+{
+	Remove_VCL_Child( __m_VCL_Pen );
+	__m_VCL_Pen = new Vcl.VclPen(this, "Pen");
+	Remove_VCL_Child( __m_VCL_Brush );
+	__m_VCL_Brush = new Ixvotix.SignalLab.DisplayBrush(this, "Brush");
+	Remove_VCL_Child( __m_VCL_Labels );
+	__m_VCL_Labels = new Ixvotix.SignalLab.OptionalLabel(this, "Labels");
+	base._VCL_InitializeDefaults( FormInitSection, true );
+}
+
+public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002) : base(root, FormInitSection, false)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		m_InUpdate ++;
+		_VCL_InitializeDefaults((root != null), true);
+		m_InUpdate --;
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection) : base(root, FormInitSection, false)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		m_InUpdate ++;
+		_VCL_InitializeDefaults((root != null), false);
+		m_InUpdate --;
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer(bool FormInitSection) : base(FormInitSection)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		_VCL_InitializeDefaults(FormInitSection, false);
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer(System.ComponentModel.IContainer container) : base(container)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		m_InUpdate ++;
+		_VCL_InitializeDefaults((container != null), false);
+		m_InUpdate --;
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer(System.ComponentModel.IComponent root) : base(root)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		m_InUpdate ++;
+		_VCL_InitializeDefaults((root != null), false);
+		m_InUpdate --;
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer(int v) : base(100)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		_VCL_InitializeDefaults(false, true);
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+//---------------------------------------------------------------------------
+public DrawBasicMarkersLayer() : base(100)
+{
+	bool __Temp_Seen_Exception = false;
+	try
+	{
+		_VCL_InitializeDefaults(false, false);
+		__Temp_Seen_Exception = true;
+	}
+	finally
+	{
+		if(!__Temp_Seen_Exception)
+			base.Dispose( true );
+	}
+}
+
+//---------------------------------------------------------------------------
+private void DisposeMembers()
+{
+	if( m_IsDisposed )
+		return;
+
+	if( __VCL_TMP_Storage__ != null )
+	{
+		var dispose = __VCL_TMP_Storage__ as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+	}
+	{
+		var dispose = __m_VCL_Pen as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+	}
+	{
+		var dispose = __m_VCL_Brush as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+	}
+	{
+		var dispose = __m_VCL_Labels as System.IDisposable;
+		if( dispose != null )
+			dispose.Dispose();
+	}
+}
+
+//---------------------------------------------------------------------------
+protected override void Dispose(bool disposing)
+{
+	if(disposing)
+	{
+		try
+		{
+			DisposeMembers();
+		}
+		finally
+		{
+			base.Dispose(true);
+		}
+	}
+	else
+		base.Dispose(false);
+}
+}
+}
