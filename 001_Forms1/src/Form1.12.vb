@@ -17,7 +17,7 @@ Partial Public Class Form1
         ' The mask command is three bytes: &H1D, the mask number, and 1 for on or 0 for off. The
         ' on/off byte is written first and the command bytes after. send_setting runs only once
         ' all three are in place.
-        If MaskA_check.Checked Then
+        If MaskC_Check.Checked Then
             WBuff(4) = Chr(1)
             SomeBytes(3) = 1
         Else
@@ -38,7 +38,7 @@ Partial Public Class Form1
 
     Private Sub MaskD_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaskD_Check.CheckedChanged
 
-        If MaskA_check.Checked Then
+        If MaskD_Check.Checked Then
             WBuff(4) = Chr(1)
             SomeBytes(3) = 1
         Else
@@ -48,7 +48,7 @@ Partial Public Class Form1
 
         End If
         WBuff(2) = Chr(&H1D)
-        ' Mask number 3 here, against 2 in the handler above. The on/off value and command code
+        ' Mask number 3 here, against 2 in the handler above. The on/off encoding and command code
         ' are the same.
         WBuff(3) = Chr(&H3)  'Set Mask D again
         SomeBytes(1) = &H1D

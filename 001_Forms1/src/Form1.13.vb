@@ -11,9 +11,6 @@ Imports System.Drawing.Imaging
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Declare Sub Sleep Lib "kernel32" _
-    (ByVal dwMilliseconds As Long)
-
     Dim tecrow1 As Object
     Dim tecrow2 As Object
     Dim tecrow3 As Object

@@ -39,6 +39,40 @@ Partial Public Class Form1
     'END WBAL BLOCK
 
 
+    'RESET all of the Display tab's sliders to the device's defaults
+    Private Sub reset_all()
+        Try
+            ' As in white_rst, setting Value does not raise Scroll, so each device value is written
+            ' explicitly. A default outside a slider's range skips the rest.
+            Bright_bar.Value = Video_Dev.Adjustment.Brightness.DefaultValue
+            brighttext.Text = Bright_bar.Value
+            Video_Dev.Adjustment.Brightness.Value = Bright_bar.Value
+            cont_bar.Value = Video_Dev.Adjustment.Contrast.DefaultValue
+            conttext.Text = cont_bar.Value
+            Video_Dev.Adjustment.Contrast.Value = cont_bar.Value
+            gain2bar.Value = Video_Dev.Adjustment.Gain.DefaultValue
+            gaintext.Text = gain2bar.Value
+            Video_Dev.Adjustment.Gain.Value = gain2bar.Value
+            gammabar.Value = Video_Dev.Adjustment.Gamma.DefaultValue
+            gammatext.Text = gammabar.Value
+            Video_Dev.Adjustment.Gamma.Value = gammabar.Value
+            Huebar.Value = Video_Dev.Adjustment.Hue.DefaultValue
+            huetext.Text = Huebar.Value
+            Video_Dev.Adjustment.Hue.Value = Huebar.Value
+            saturationbar.Value = Video_Dev.Adjustment.Saturation.DefaultValue
+            saturationtext.Text = saturationbar.Value
+            Video_Dev.Adjustment.Saturation.Value = saturationbar.Value
+            sharpnessbar.Value = Video_Dev.Adjustment.Sharpness.DefaultValue
+            sharpnesstext.Text = sharpnessbar.Value
+            Video_Dev.Adjustment.Sharpness.Value = sharpnessbar.Value
+        Catch ex As Exception
+        End Try
+        white_rst()
+
+    End Sub
+    'END RESET BLOCK
+
+
     'Defaults button
 
     Private Sub defaultsbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles defaultsbutton.Click

@@ -25,7 +25,7 @@ Partial Class Form1
         Me.countdown_secs.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.countdown_secs.Location = New System.Drawing.Point(342, 279)
         Me.countdown_secs.Name = "countdown_secs"
-        Me.countdown_secs.Size = New System.Drawing.Size(81, 21)
+        Me.countdown_secs.Size = New System.Drawing.Size(81, 26)
         Me.countdown_secs.TabIndex = 6
         Me.countdown_secs.Text = "0:00"
         Me.countdown_secs.Visible = False

@@ -18,7 +18,7 @@ Partial Public Class Form1
     ''' Runs while the window is closing. The value left in e.Cancel decides whether the close goes
     ''' ahead.
     ''' </summary>
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim result As Object
 
         ' Button2 (No) is the default, so pressing Enter at this prompt keeps the program open

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
         Dim p As Integer
         Dim w As Integer
@@ -249,8 +249,8 @@ Partial Public Class Form1
         End If
 
         'Set AWC Red and Blue command timers if necessary
-        If WB_ATW_radio.Checked = True then
-            ' AWC_Set is enabled only while ATW is the selected white balance mode.
+        If WB_AWC_radio.Checked = True then
+            ' AWC_Set is enabled only while AWC is the selected white balance mode.
             AWC_Set.Enabled = True
         Else
             AWC_Set.Enabled = False
@@ -286,10 +286,18 @@ Partial Public Class Form1
 
         End Try
 
-        ' Chain runs Sharpen to ChangeRate1 to the histogram. The input pins are connected
-        ' downstream first.
+        ' Chain runs Video_Dev through the filters to Sharpen, ChangeRate1, the histogram and its
+        ' scope. The input pins are connected downstream first.
         Preview2.Histogram1.InputPin.Connect(ChangeRate1.OutputPin)
         ChangeRate1.InputPin.Connect(Sharpen.OutputPin)
+        Sharpen.InputPin.Connect(Lowpass.OutputPin)
+        Lowpass.InputPin.Connect(Gaussian.OutputPin)
+        Gaussian.InputPin.Connect(deinterlace.OutputPin)
+        deinterlace.InputPin.Connect(smooth.OutputPin)
+        smooth.InputPin.Connect(snr.OutputPin)
+        snr.InputPin.Connect(xsharp.OutputPin)
+        xsharp.InputPin.Connect(Video_Dev.OutputPin)
+        Preview2.Scope1.InputPins.Connect(Preview2.Histogram1.OutputPins)
 
         'Triggers the Reading_config question in COM_______ routine that chooses what data to put on which display lines
         reading_config = 0

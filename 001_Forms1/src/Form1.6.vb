@@ -5,7 +5,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
 #Region "Form Close - When the form closes we end and close the serial port"
-    Private Sub Form1_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closed
         'END AND CLOSE SERIAL PORT
         stop_Count()
         ' stop_Count runs first, so the port stays open until the count has been stopped.

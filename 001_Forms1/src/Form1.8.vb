@@ -37,9 +37,9 @@ Partial Public Class Form1
                         Case 2
                             'FRM
                             If list_(i) = 1 Then
-                                CamRev3_Radio.Checked = True
+                                CamRev1_radio.Checked = True
                             ElseIf list_(i) = 2 Then
-                                CamRev3_Radio.Checked = True
+                                CamRev2_radio.Checked = True
                             ElseIf list_(i) = 3 Then
                                 CamRev3_Radio.Checked = True
                             End If

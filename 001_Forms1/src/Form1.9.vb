@@ -63,7 +63,7 @@ Partial Public Class Form1
                         ' earlier controls already changed.
                         ALC_Numeric.Value = vals(I)
                     Case 5
-                        If vals(I) = "OFF" Then BLC_OFF_radio.Checked = True Else If vals(I) = "ON" Then BLC_ON_radio.Checked = True Else If vals(I) = "PEAk" Then BLC_Peak_radio.Checked = True
+                        If vals(I) = "OFF" Then BLC_OFF_radio.Checked = True Else If vals(I) = "ON" Then BLC_ON_radio.Checked = True Else If vals(I) = "PEAK" Then BLC_Peak_radio.Checked = True
                     Case 6
                         ' Flags sit at every third character starting at position 2 (2, 5, 8 ...
                         ' 23), giving eight flags for BLC_11 to BLC_81. Entries 7 to 11 fill
@@ -151,7 +151,7 @@ Partial Public Class Form1
                         ' loaded text.
                         set_text()
                     Case 24
-                        If vals(I) = "TL" Then loc2_tl_radio.Checked = True Else If vals(I) = "BL" Then loc2_bl_radio.Checked = True Else If vals(I) = "TR" Then loc2_tr_radio.Checked = True Else If vals(I) = "BR" Then loc2_tr_radio.Checked = True
+                        If vals(I) = "TL" Then loc2_tl_radio.Checked = True Else If vals(I) = "BL" Then loc2_bl_radio.Checked = True Else If vals(I) = "TR" Then loc2_tr_radio.Checked = True Else If vals(I) = "BR" Then loc2_br_radio.Checked = True
                     Case 25
                         HGAIN_numeric.Value = vals(I)
                     Case 26

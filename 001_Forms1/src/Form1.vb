@@ -185,10 +185,9 @@ Partial Public Class Form1
     Friend WithEvents Reticule_lbl As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' The element type is Object, so every element is late-bound, and the array itself is Nothing
-    ''' until it is assigned.
+    ''' The element type is Object, so every element is late-bound.
     ''' </summary>
-    Public rxChar() As Object
+    Public rxChar(12) As Object
     Public rxText As Object
     Public rxBLC_Peak_Numeric As String
     Public rxLoc2 As String
@@ -252,27 +251,18 @@ Partial Public Class Form1
 
     Private sense_time As Integer
     Private park As Boolean
-    ''' <summary>
-    ''' Nothing until assigned, so any byte access before that throws NullReferenceException.
-    ''' </summary>
-    Private SomeBytes() As Byte
+    Private SomeBytes(15) As Byte
 
 
     ''' <summary>
-    ''' These are two-dimensional arrays with no size until assigned or ReDim'd, and indexing them
-    ''' before that throws NullReferenceException. ReDim Preserve can only resize the last
-    ''' dimension.
+    ''' These are two-dimensional arrays. ReDim Preserve can only resize the last dimension.
     ''' </summary>
-    Private BLCs(,) As Object
-    Private BLCVal(,) As Object
-    Private TECs(,) As Object
-    Private TECVal(,) As Object
-    ''' <summary>
-    ''' Both are Nothing until they are given a size, so reading Length or any element before that
-    ''' throws NullReferenceException.
-    ''' </summary>
-    Private RBuff() As Object
-    Private WBuff() As Object
+    Private BLCs(5, 7) As Object
+    Private BLCVal(5, 7) As Object
+    Private TECs(5, 7) As Object
+    Private TECVal(5, 7) As Object
+    Private RBuff(18) As Object
+    Private WBuff(18) As Object
 
 
     ''' <summary>

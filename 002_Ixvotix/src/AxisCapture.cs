@@ -28,7 +28,7 @@ public class AxisCapture : Vcl.VclComponent
 		if( __VCL_TMP_Storage__ == null )
 		{
 			__T_VCL_TMP_STORAGE__ TmpValues = new __T_VCL_TMP_STORAGE__();
-			if( Get_Own_Handle() != (System.IntPtr)0 )
+			if( Get_Own_Handle() != 0 )
 			{
 				TmpValues.FrameRate.Set( FrameRate );
 				TmpValues.Enabled.Set( Enabled );
@@ -42,7 +42,7 @@ public class AxisCapture : Vcl.VclComponent
 	
     public override void VCL_PopulateFromStorage()
     {
-		if( Get_Own_Handle() != (System.IntPtr)0 )
+		if( Get_Own_Handle() != 0 )
 		{
 			if( __VCL_TMP_Storage__ != null )
 			{
@@ -191,14 +191,14 @@ public class AxisCapture : Vcl.VclComponent
 			if( __VCL_TMP_Storage__ != null )
 				return( (double)(__VCL_TMP_Storage__.FrameRate.Get()) );
 				
-			if( Get_Own_Handle() != (System.IntPtr)0 )
+			if( Get_Own_Handle() != 0 )
 				return (double)( Vcl.Native.Access.VCL_GetDoubleProperty( Get_VCL_Handle(), @"FrameRate" ) );
 			else
 				return (double)(0);
 		}
 		set
 		{
-			if( (Get_Own_Handle() == (System.IntPtr)0) && ( __VCL_TMP_Storage__ == null ) )
+			if( (Get_Own_Handle() == 0) && ( __VCL_TMP_Storage__ == null ) )
 				__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 				
 			if( __VCL_TMP_Storage__ != null )
@@ -220,14 +220,14 @@ public class AxisCapture : Vcl.VclComponent
 			if( __VCL_TMP_Storage__ != null )
 				return( (bool)(__VCL_TMP_Storage__.Enabled.Get()) );
 
-			if( Get_Own_Handle() != (System.IntPtr)0 )
+			if( Get_Own_Handle() != 0 )
 			    return (bool)(Ixvotix.VideoLab.Native.TVLAxisCapture.GetEnabled( Get_Own_Handle() ) );
 			else
 				return (bool)(true);
 		}
 		set
 		{
-			if( (Get_Own_Handle() == (System.IntPtr)0) && ( __VCL_TMP_Storage__ == null ) )
+			if( (Get_Own_Handle() == 0) && ( __VCL_TMP_Storage__ == null ) )
 				__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 				
 			if( __VCL_TMP_Storage__ != null )
@@ -249,14 +249,14 @@ public class AxisCapture : Vcl.VclComponent
 			if( __VCL_TMP_Storage__ != null )
 				return( (string)(__VCL_TMP_Storage__.URL.Get()) );
 				
-			if( Get_Own_Handle() != (System.IntPtr)0 )
+			if( Get_Own_Handle() != 0 )
 				return (string)( Vcl.Native.Access.VCL_GetStringProperty( Get_VCL_Handle(), @"URL" ) );
 			else
 				return (string)(@"");
 		}
 		set
 		{
-			if( (Get_Own_Handle() == (System.IntPtr)0) && ( __VCL_TMP_Storage__ == null ) )
+			if( (Get_Own_Handle() == 0) && ( __VCL_TMP_Storage__ == null ) )
 				__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 				
 			if( __VCL_TMP_Storage__ != null )

@@ -71,6 +71,19 @@ public override void VCL_PopulateFromStorage()
 	[System.ComponentModel.Editor( typeof( Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor ), typeof( System.Drawing.Design.UITypeEditor ) )]
 	public Ixvotix.VideoLab.DrawShapeType ShapeType
 	{
+		get
+		{
+			Ixvotix.VideoLab.DrawShapeType shapeType;
+			if( __VCL_TMP_Storage__ != null )
+				shapeType = __VCL_TMP_Storage__.ShapeType.Get();
+			else
+			if( Get_Own_Handle() != 0 )
+				shapeType = (Ixvotix.VideoLab.DrawShapeType)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "ShapeType" );
+			else
+				shapeType = DrawShapeType.Rectangle;
+			return shapeType;
+		}
+
 		set
 		{
 			if(( Get_Own_Handle() == 0) && ( __VCL_TMP_Storage__ == null ))

@@ -113,6 +113,15 @@ public float Y
 [System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
 public Ixvotix.SignalLab.CoordinateMode CoordinateMode
 {
+	get
+	{
+		Ixvotix.SignalLab.CoordinateMode VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode;
+		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = __VCL_TMP_Storage__.CoordinateMode.Get(); else 
+		if( Get_Own_Handle() != 0 )
+			VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = (Ixvotix.SignalLab.CoordinateMode)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "CoordinateMode");
+		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = (Ixvotix.SignalLab.CoordinateMode)0;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode;
+	}
 	set
 	{
 		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )

@@ -119,6 +119,15 @@ public Ixvotix.SignalLab.OptionalLabel Labels
 [System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
 public Ixvotix.SignalLab.DisplayMarkerShape Shape
 {
+	get
+	{
+		Ixvotix.SignalLab.DisplayMarkerShape VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha;
+		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = __VCL_TMP_Storage__.Shape.Get(); else 
+		if( Get_Own_Handle() != 0 )
+			VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = (Ixvotix.SignalLab.DisplayMarkerShape)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Shape");
+		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = (Ixvotix.SignalLab.DisplayMarkerShape)4;
+		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha;
+	}
 	set
 	{
 		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )

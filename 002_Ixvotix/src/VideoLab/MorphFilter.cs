@@ -90,6 +90,15 @@ namespace Ixvotix.VideoLab
         	[DesignerSerializationVisibility( DesignerSerializationVisibility.Visible )]
 		[Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(UITypeEditor))]public MorphType MorphType
 		{
+			get
+			{
+				if( __VCL_TMP_Storage__ != null )
+					return __VCL_TMP_Storage__.MorphType.Get();
+				else if( Get_Own_Handle() != 0 )
+					return (MorphType)( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "MorphType" ) );
+				else
+					return MorphType.Erode;
+			}
 			set
 			{
 				if( Get_Own_Handle() == 0 )

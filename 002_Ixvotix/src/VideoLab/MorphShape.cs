@@ -83,6 +83,15 @@ namespace Ixvotix.VideoLab
 		[Browsable(true)]
 		public MorphShapeType ShapeType
 		{
+			get
+			{
+				if( __VCL_TMP_Storage__ != null )
+					return __VCL_TMP_Storage__.ShapeType.Get();
+				else if( Get_Own_Handle() != 0 )
+					return (MorphShapeType)( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "ShapeType" ) );
+				else
+					return MorphShapeType.Rectangle;
+			}
 			set
 			{
 				if( Get_Own_Handle() == 0 )
@@ -96,7 +105,7 @@ namespace Ixvotix.VideoLab
 			}
 		}
 		
-		[IndexerName("Items")]
+		[System.Runtime.CompilerServices.IndexerName("Items")]
 		[Browsable(false)]
 		[DescriptionAttribute( "Two dimensional array of bits for defining custom Morph shape." )]
         	[DesignerSerializationVisibility( DesignerSerializationVisibility.Hidden )]

@@ -96,6 +96,15 @@ namespace Ixvotix.VideoLab
 		[DescriptionAttribute( "Specifies the resize mode of the region." )]
 		public ResizeMode Mode
 		{
+			get
+			{
+				if( __VCL_TMP_Storage__ != null )
+					return __VCL_TMP_Storage__.Mode.Get();
+				else if( Get_Own_Handle() != 0 )
+					return (ResizeMode)( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Mode" ) );
+				else
+					return ResizeMode.Keep;
+			}
 			set
 			{
 				if( Get_Own_Handle() == 0 )

@@ -1,0 +1,38 @@
+Imports System.Reflection
+
+<Collection("Form1")>
+Public Class OverlayLedTests
+    <Fact>
+    Public Sub Set_text_sends_the_dictionary_codes_of_the_text()
+        Dim f = Form1Fixture.Form
+        f.Text2_in.Text = "A1"
+        Dim before = Form1Fixture.CameraLines().Length
+        f.set_text()
+        Dim sent = ""
+        For i = 1 To 40
+            sent = String.Join("|", Form1Fixture.CameraLines().Skip(before))
+            If sent <> "" Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.StartsWith("02 21 10 01 11 01 10 10 10 10 10 10 10 10 10 10 03 ", sent)
+    End Sub
+
+    <Fact>
+    Public Sub Clicking_the_yellow_LED_and_confirming_ends_the_safety_lock()
+        Dim f = Form1Fixture.Form
+        f.SensUp_combo.SelectedIndex = 0
+        f.SensUp_combo.SelectedIndex = 12
+        Assert.Equal(Color.Yellow, f.LED1.BackColor)
+        Dim confirm As New Timer With {.Interval = 100}
+        AddHandler confirm.Tick, Sub()
+                                     For Each o As Form In Application.OpenForms
+                                         If o.Modal Then o.DialogResult = DialogResult.OK
+                                     Next
+                                 End Sub
+        confirm.Start()
+        Dim p = f.LED1.Location + New Size(f.LED1.Size.Width \ 2, f.LED1.Size.Height \ 2)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ShapeContainer6, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+        confirm.Dispose()
+        Assert.Equal(Color.Lime, f.LED1.BackColor)
+    End Sub
+End Class
