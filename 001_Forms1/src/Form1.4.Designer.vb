@@ -116,6 +116,7 @@ Partial Class Form1
         'SerialPort1
         '
         Me.SerialPort1.DtrEnable = True
+        Me.SerialPort1.PortName = "COM1"
         Me.SerialPort1.ReadTimeout = 1000
         Me.SerialPort1.RtsEnable = True
         '

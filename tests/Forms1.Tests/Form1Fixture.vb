@@ -18,8 +18,6 @@ Public Module Form1Fixture
                     If Not File.Exists("COM1") Then StartLine()
                     Launcher.DataReceivedPoller.Start()
                     _form = Global.Forms1.My.MyProject.Forms.Form1
-                    ' COM1, as a new SerialPort names it on Windows (Mono names /dev/ttyS0), unless config.ini says else.
-                    _form.COMPort_combo.SelectedIndex = 0
                     _form.Show()
                 End If
                 Return _form

@@ -25,9 +25,8 @@ Public Class OverlayLedTests
         Assert.Equal(Color.Yellow, f.LED1.BackColor)
         Dim confirm As New Timer With {.Interval = 100}
         AddHandler confirm.Tick, Sub()
-                                     For Each o As Form In Application.OpenForms
-                                         If o.Modal Then o.DialogResult = DialogResult.OK
-                                     Next
+                                     Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
+                                     If box IsNot Nothing Then box.DialogResult = DialogResult.OK
                                  End Sub
         confirm.Start()
         Dim p = f.LED1.Location + New Size(f.LED1.Size.Width \ 2, f.LED1.Size.Height \ 2)
