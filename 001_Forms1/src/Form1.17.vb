@@ -242,7 +242,6 @@ Partial Public Class Form1
     Private Sub GenericFilter1_ProcessData(ByVal Sender As Object, ByVal Args As Ixvotix.VideoLab.VideoProcessDataEventArgs) Handles GenericFilter1.ProcessData
         ' This runs for every frame while GenericFilter1 is connected, which only happens inside
         ' Cap. abitmap always holds the latest frame.
-        abitmap = New Bitmap(BitWidth, BitHeight, System.Drawing.Imaging.PixelFormat.Format24bppRgb)
         abitmap = Args.InBuffer.ToBitmap
     End Sub
     'END CAPTURE BLOCK

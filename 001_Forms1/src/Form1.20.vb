@@ -134,6 +134,7 @@ Partial Public Class Form1
                 Cap_text.Visible = True
                 Cap_text.Refresh()
                 FrameCap_button_Click(sender, e)
+                Cap_text.Visible = False
             End If
             If integ_qty <> 999 Then integ_qty = integ_qty - 1
             If integ_qty > 0 Then
@@ -184,7 +185,7 @@ Partial Public Class Form1
             NightVisionB_Check.Checked = False
             night_colors(Color.DarkRed, Color.Salmon)
         ElseIf NightVisionB_Check.Checked = False Then
-            night_colors(SystemColors.Window, SystemColors.ControlText)
+            day_colors()
         End If
     End Sub
 
@@ -193,16 +194,28 @@ Partial Public Class Form1
             NightVision_CheckBox.Checked = False
             night_colors(Color.DarkBlue, Color.LightSteelBlue)
         ElseIf NightVision_CheckBox.Checked = False Then
-            night_colors(SystemColors.Window, SystemColors.ControlText)
+            day_colors()
         End If
     End Sub
 
+    ' The designer's back colours of the window and of its tab pages, kept when night vision first
+    ' darkens them.
+    Private designer_colors As New Dictionary(Of Control, Color)
+
     Private Sub night_colors(ByVal back As Color, ByVal fore As Color)
-        Me.BackColor = back
-        Me.ForeColor = fore
-        For Each page As TabPage In Video_Tab.TabPages
-            page.BackColor = back
+        For Each c In Video_Tab.TabPages.Cast(Of Control).Concat(Integration_tab.TabPages.Cast(Of Control)).Concat({Me})
+            If Not designer_colors.ContainsKey(c) Then designer_colors(c) = c.BackColor
+            c.BackColor = back
         Next
+        Me.ForeColor = fore
+    End Sub
+
+    ' Gives the window and each tab page the colours the designer gave them.
+    Private Sub day_colors()
+        For Each c In designer_colors.Keys
+            c.BackColor = designer_colors(c)
+        Next
+        Me.ForeColor = SystemColors.ControlText
     End Sub
 #End Region
 

@@ -4,7 +4,7 @@ Imports System.Reflection
 Public Class CameraLineTests
     Private Shared Function Arrived(line As String, after As Integer) As Boolean
         For i = 1 To 40
-            If Form1Fixture.CameraLines().Skip(after).Contains(line) Then Return True
+            If Form1Fixture.CameraLines().Skip(after).Any(Function(l) l.StartsWith(line)) Then Return True
             Threading.Thread.Sleep(50)
         Next
         Return False
@@ -17,6 +17,41 @@ Public Class CameraLineTests
         Dim after = Form1Fixture.CameraLines().Length
         f.ColorBar_check.Checked = True
         Assert.True(Arrived("02 21 1D 17 01 00 00 00 00 00 00 00 00 00 00 00 03 D6 50 CRC ok", after))
+    End Sub
+
+    <Fact>
+    Public Sub WriteSendsEverySettingToTheCamera()
+        Dim f = Form1Fixture.Form
+        ' Set without telling the camera, as while set_form runs. A Sense Up below 128X starts no
+        ' safety lock.
+        Dim readingConfig = GetType(Global.Forms1.Form1).GetField("reading_config", BindingFlags.NonPublic Or BindingFlags.Instance)
+        readingConfig.SetValue(f, 1)
+        f.SensUp_combo.SelectedIndex = 0
+        f.ALC_Numeric.Value = 3
+        f.Gamma_Combo.SelectedIndex = 1
+        f.TEC_Level_Numeric.Value = 4
+        readingConfig.SetValue(f, 0)
+        Dim after = Form1Fixture.CameraLines().Length
+        f.Write_Button.PerformClick()
+        Assert.True(Arrived("02 21 10 03 ", after))
+        Dim sent = Form1Fixture.CameraLines().Skip(after).ToArray()
+        For Each frame In {"02 21 17 03 ", "02 21 1D 14 01 ", "02 21 47 02 04 "}
+            Assert.Contains(sent, Function(line) line.StartsWith(frame))
+        Next
+        Assert.Superset(New HashSet(Of String)({"10", "11", "12", "15", "17", "18", "19", "1A", "1B", "1D", "1F", "47", "48"}),
+                        New HashSet(Of String)(sent.Select(Function(line) line.Substring(6, 2))))
+    End Sub
+
+    <Fact>
+    Public Sub AWCSetSendsTheAWCCommandTwice()
+        Dim f = Form1Fixture.Form
+        f.Video_Tab.SelectedTab = f.TabPage1
+        f.WB_AWC_radio.Checked = True
+        Dim after = Form1Fixture.CameraLines().Length
+        f.AWC_Set.PerformClick()
+        Threading.Thread.Sleep(300)
+        f.WB_Manual_radio.Checked = True
+        Assert.Equal(2, Form1Fixture.CameraLines().Skip(after).Count(Function(line) line.StartsWith("02 21 1B 00 01 ")))
     End Sub
 
     <Fact>

@@ -9,7 +9,13 @@ Public Class IntegrationTests
     <Fact>
     Public Sub Start_runs_the_set_quantity_of_integrations_then_stops()
         Dim f = Form1Fixture.Form
-        f.Armed_Check.Checked = False
+        Dim d = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+        IO.Directory.CreateDirectory(d)
+        f.Video_Tab.SelectedTab = f.TabPage7
+        VideoTests.ChoosePath(f, f.Cap_Path_Button, IO.Path.Combine(d, "shot"))
+        f.BMP_Check.Checked = True
+        f.Armed_Check.Checked = True
+        f.Video_Tab.SelectedTab = f.TabPage1
         f.Integration_secs.Value = 3
         f.Integration_qty.Value = 2
         Handle(f, "Integration_Start_Click")
@@ -22,6 +28,8 @@ Public Class IntegrationTests
         Assert.Equal("0:03", f.countdown_secs.Text)
         Assert.Equal("1", f.countdown_qty.Text)
         Assert.True(f.Timer1.Enabled)
+        Assert.False(f.Cap_text.Visible)
+        Assert.Single(IO.Directory.GetFiles(d, "*.bmp"))
         For i = 1 To 3
             Handle(f, "Timer1_Tick")
         Next
@@ -30,6 +38,8 @@ Public Class IntegrationTests
         Assert.True(f.Integration_Start.Enabled)
         Assert.False(f.Integration_Stop.Enabled)
         Assert.Equal("2", f.countdown_qty.Text)
+        Assert.Equal(2, IO.Directory.GetFiles(d, "*.bmp").Length)
+        f.Armed_Check.Checked = False
     End Sub
 
     <Fact>

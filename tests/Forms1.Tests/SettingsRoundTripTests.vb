@@ -37,4 +37,41 @@ Public Class SettingsRoundTripTests
         f.CamRev3_Radio.Checked = True
         f.save_ini()
     End Sub
+
+    <Fact>
+    Public Sub Config_Save_keeps_the_system_config_that_start_loads()
+        Dim f = Form1Fixture.Form
+        Dim startConfig = IO.File.ReadAllText("config.ini")
+        f.Video_Tab.SelectedTab = f.TabPage3
+        f.TYPE_COLOR_radio.Checked = True
+        f.ToolTip_Check.Checked = False
+        f.NightVisionB_Check.Checked = True
+        f.Pathtext.Text = "/tmp/video"
+        f.Config_Save_button.PerformClick()
+        f.Type_BW_radio.Checked = True
+        f.ToolTip_Check.Checked = True
+        f.NightVisionB_Check.Checked = False
+        f.Pathtext.Text = "none"
+        f.Load_Config()
+        Dim loaded = {f.TYPE_COLOR_radio.Checked, f.ToolTip_Check.Checked, f.NightVisionB_Check.Checked}
+        Dim path = f.Pathtext.Text
+        IO.File.WriteAllText("config.ini", startConfig)
+        f.Load_Config()
+        Assert.Equal({True, False, True}, loaded)
+        Assert.Equal("/tmp/video", path)
+    End Sub
+
+    <Fact>
+    Public Sub Night_vision_boxes_clear_each_other_and_clearing_both_restores_the_colours()
+        Dim f = Form1Fixture.Form
+        Dim shaded = f.Video_Tab.TabPages.Cast(Of Control).Concat(f.Integration_tab.TabPages.Cast(Of Control)).Concat({f}).ToArray()
+        Dim startColours = shaded.Select(Function(c) c.BackColor).ToArray()
+        f.NightVision_CheckBox.Checked = True
+        f.NightVisionB_Check.Checked = True
+        Assert.False(f.NightVision_CheckBox.Checked)
+        Assert.All(shaded, Sub(c) Assert.Equal(Color.DarkBlue, c.BackColor))
+        f.NightVisionB_Check.Checked = False
+        Assert.Equal(startColours, shaded.Select(Function(c) c.BackColor))
+        Assert.Equal(SystemColors.ControlText, f.ForeColor)
+    End Sub
 End Class

@@ -12,7 +12,7 @@ Public Class VideoTests
     End Function
 
     ' Clicks a path button, answering its save dialog with the given name.
-    Private Shared Sub ChoosePath(f As Global.Forms1.Form1, button As Button, name As String)
+    Friend Shared Sub ChoosePath(f As Global.Forms1.Form1, button As Button, name As String)
         f.SaveFileDialog1.FileName = name
         Dim ok As New Windows.Forms.Timer With {.Interval = 200}
         AddHandler ok.Tick, Sub()
@@ -124,11 +124,32 @@ Public Class VideoTests
         Dim second = New FileInfo(file).Length
         f.Vid_Stop_Button.PerformClick()
         Dim closed = IO.File.ReadAllBytes(file)
+        ' A frame that was already on its way to the logger when Stop was clicked.
+        f.AviLogger1.InputPin.Receive(New VideoBuffer(640, 480, 30))
         Thread.Sleep(300)
         Assert.True(second > first)
-        Assert.Equal(closed.Length, New FileInfo(file).Length)
+        Assert.Equal(closed, IO.File.ReadAllBytes(file))
         Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(closed, 0, 4))
         Assert.Equal(closed.Length - 8, BitConverter.ToInt32(closed, 4))
+        ' Headers, then a chunk and an index entry for each frame the header counts.
+        Dim frames = BitConverter.ToInt32(closed, 48), frameSize = BitConverter.ToInt32(closed, 60)
+        Assert.Equal(232 + frames * (frameSize + 24), closed.Length)
+    End Sub
+
+    <Fact>
+    Public Sub Chosen_video_size_reaches_the_capture_and_the_preview()
+        Dim f = Form1Fixture.Form
+        f.Video_Tab.SelectedTab = f.TabPage7
+        f.VMode_size_Combo.SelectedIndex = 3
+        Dim frame As New TaskCompletionSource(Of VideoBuffer)
+        Dim pin As New SinkPin With {.Received = Sub(d) frame.TrySetResult(CType(d, VideoBuffer))}
+        pin.Connect(f.ChangeRate1.OutputPin)
+        Assert.True(frame.Task.Wait(3000))
+        pin.Disconnect()
+        Dim preview = Global.Forms1.My.MyProject.Forms.Preview.Size
+        f.VMode_size_Combo.SelectedIndex = 0
+        Assert.Equal(New Drawing.Size(1024, 768), New Drawing.Size(frame.Task.Result.Width, frame.Task.Result.Height))
+        Assert.Equal(New Drawing.Size(1024, 768), preview)
     End Sub
 
     <Fact>

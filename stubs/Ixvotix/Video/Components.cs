@@ -149,7 +149,9 @@ namespace Ixvotix.VideoLab
         }
     }
 
-    // Writes the frames it receives to FileName as an uncompressed AVI, finished by Close.
+    // Writes the frames it receives to FileName as an uncompressed AVI, finished by Close. Close also
+    // disconnects InputPin: a frame still on its way from the source's copy of its sinks, or one
+    // arriving after the pin was disconnected, is dropped until the pin is connected again.
     public class VideoLogger : VideoComponent
     {
         readonly object sync = new object();
@@ -168,6 +170,7 @@ namespace Ixvotix.VideoLab
         {
             lock (sync)
             {
+                if (inputPin.Source == null) return;
                 if (writer == null && !string.IsNullOrEmpty(FileName)) writer = new AviFileWriter(FileName, frame);
                 if (writer != null) writer.Write(frame);
             }
@@ -177,6 +180,7 @@ namespace Ixvotix.VideoLab
         {
             lock (sync)
             {
+                inputPin.Disconnect();
                 if (writer != null) writer.Close();
                 writer = null;
             }
