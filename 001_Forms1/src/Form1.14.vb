@@ -13,7 +13,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Runs on the serial port's worker thread, not the UI thread, so the rx fields below are
     ''' written from that thread. Each reply is turned into a "#"-separated hex string, and only a
-    ''' 19-byte reply is stored, into the fields of the page named by set_num.
+    ''' 19-byte reply is stored, into the fields of the page named by set_num. A reply that arrives
+    ''' in pieces is gathered over several events.
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim RData As String
@@ -21,11 +22,15 @@ Partial Public Class Form1
         Dim RData2() As Object
         Dim i As Int16
         ReDim RData2(19)
-        Response = ""
-        ' The byte count is taken before ReadExisting empties the buffer. It is the count that
-        ' decides below whether this chunk is a whole reply.
-        count = SerialPort1.BytesToRead
         RData = SerialPort1.ReadExisting
+        ' A new reply starts at its STX, or once the last one is whole (or overran).
+        If count >= 19 Or Mid(RData, 1, 1) = Chr(2) Then
+            Response = ""
+            count = 0
+        End If
+        ' Windows-1252 gives one character a byte. The total so far decides below whether a whole
+        ' reply has arrived.
+        count = count + Len(RData)
 
         ' Hex gives no leading zero and no padding. For example, bytes 02 31 45 05 become
         ' "#2#31#45#5", so stored values can be one or two characters long.
@@ -37,8 +42,8 @@ Partial Public Class Form1
         ' Blocks the port's event thread for 100 ms before parsing. Further DataReceived events
         ' wait behind it.
         Sleep(100)
-        ' Only a chunk that was exactly 19 bytes when the event fired is parsed. Shorter or longer
-        ' chunks are dropped, and Response is rebuilt from scratch on the next event.
+        ' Only a reply of exactly 19 bytes is parsed. A shorter one waits for the rest; a longer
+        ' one is dropped, and Response is rebuilt from scratch on the next event.
         If count = 19 Then
             RTotalBuff = Response
             ' set_num is whatever the last ReadLine call set, so a reply is mapped to the most

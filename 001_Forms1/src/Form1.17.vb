@@ -199,6 +199,7 @@ Partial Public Class Form1
             reset_all()
             Interlaced_Text.Text = "(Video Interlaced?: " & Video_Dev.Interlacing.Interlaced & ")"
         Catch ex As Exception
+            MsgBox("The video device could not be restarted: " & ex.Message, , "Error")
         End Try
 
     End Sub
@@ -216,6 +217,7 @@ Partial Public Class Form1
             reset_all()
             Interlaced_Text.Text = "(Video Interlaced?: " & Video_Dev.Interlacing.Interlaced & ")"
         Catch ex As Exception
+            MsgBox("The video device could not be restarted: " & ex.Message, , "Error")
         End Try
 
     End Sub
@@ -367,6 +369,8 @@ Partial Public Class Form1
                 Capture_label.Text = "CAPTURING 0:00"
                 Timer2.Start()
             Catch ex As Exception
+                Capture_label.Visible = False
+                MsgBox("The video could not be recorded: " & ex.Message, , "Error")
             End Try
 
         End If
@@ -496,6 +500,7 @@ Partial Public Class Form1
         If BMP_Check.Checked = 0 And JPG_Check.Checked = 0 And TIFF_Check.Checked = 0 Then
             MsgBox("You must select at least one image format", , "Error")
         Else
+            Dim bmap As Drawing.Bitmap = Nothing
             Try
                 ' GenericFilter1 only receives frames while connected. The pause gives ProcessData
                 ' time to store at least one frame in abitmap.
@@ -503,8 +508,8 @@ Partial Public Class Form1
                 Sleep(500)
                 ' The frame is copied and scaled to BitWidth x BitHeight. Each format below saves
                 ' this same copy.
-                Dim bmap As New Drawing.Bitmap(abitmap, BitWidth, BitHeight)
-                ' Any exception skips the remaining formats and the disconnect without a message.
+                bmap = New Drawing.Bitmap(abitmap, BitWidth, BitHeight)
+                ' Any exception skips the remaining formats and is shown.
                 If BMP_Check.Checked Then
                     bmap.Save(formatted_capname & ".bmp", Drawing.Imaging.ImageFormat.Bmp)
                 End If
@@ -514,10 +519,11 @@ Partial Public Class Form1
                 If TIFF_Check.Checked Then
                     bmap.Save(formatted_capname & ".tiff", Drawing.Imaging.ImageFormat.Tiff)
                 End If
-                GenericFilter1.InputPin.Disconnect()
-                bmap.Dispose()
             Catch ex As Exception
-
+                MsgBox("The image could not be saved: " & ex.Message, , "Error")
+            Finally
+                GenericFilter1.InputPin.Disconnect()
+                If bmap IsNot Nothing Then bmap.Dispose()
             End Try
 
 

@@ -242,8 +242,8 @@ Partial Class Form1
         'OptionalVideoSize1
         '
         OptionalVideoSize1.Current = False
-        OptionalVideoSize1.Height = CType(640, UInteger)
-        OptionalVideoSize1.Width = CType(480, UInteger)
+        OptionalVideoSize1.Height = CType(480, UInteger)
+        OptionalVideoSize1.Width = CType(640, UInteger)
         Me.Video_Dev.VideoSize = OptionalVideoSize1
         '
         'DsSwitches2

@@ -47,7 +47,7 @@ Partial Public Class Form1
         d.Add("L", 28) 'Mask Cycle
         d.Add("M", 29) 'Mask Shape Cycle
         d.Add("N", 30) 'Mask Alternate Invert
-        d.Add("O", 0) 'Unmasks Screen 1
+        d.Add("O", 31) 'Unmasks Screen 1
         d.Add("P", 32) 'Masks Screen 1
         d.Add("Q", 33) 'Stencils Screen 1
         d.Add("R", 34) 'Inverts Screen 1
@@ -128,44 +128,45 @@ Partial Public Class Form1
         d2.Add("1C", "L") 'Mask Cycle
         d2.Add("1D", "M") 'Mask Shape Cycle
         d2.Add("1E", "N") 'Mask Alternate Invert
-        d2.Add("20", "P") 'Unmasks Screen 1
-        d2.Add("21", "Q") 'Masks Screen 1
-        d2.Add("22", "R") 'Stencils Screen 1
-        d2.Add("23", "S") 'Inverts Screen 1
-        d2.Add("24", "T") 'Unmasks Screen 2
-        d2.Add("25", "U") 'Masks Screen 2
-        d2.Add("26", "V") 'Stencils Screen 2
-        d2.Add("27", "W") 'Inverts Screen 2
-        d2.Add("28", "X") 'Unmasks Screen 3
-        d2.Add("29", "Y") 'Masks Screen 3
-        d2.Add("2A", "Z") 'Stencils Screen 3
-        d2.Add("51", "a") 'Inverts Screen 3
-        d2.Add("52", "b") 'CAM Composite On Screen 1
-        d2.Add("53", "c") 'CAM Composite On Screen 2
-        d2.Add("54", "d") 'CAM Composite On Screen 3
-        d2.Add("55", "e") 'Color Bars On Screen 1
-        d2.Add("56", "f") 'Color Bars On Screen 2
-        d2.Add("57", "g") 'Color Bars On Screen 3
-        d2.Add("58", "h") 'Preview Luma On Screen 1
-        d2.Add("59", "i") 'Preview Luma On Screen 2
-        d2.Add("5A", "j") 'Preview Luma On Screen 3
-        d2.Add("5B", "k") 'Mask Box is Shown
-        d2.Add("5C", "l") 'Screen 1 Shown
-        d2.Add("5D", "m") 'Screen 2 Shown
-        d2.Add("5E", "n") 'Screen 3 Shown
-        d2.Add("5F", "o") 'Sharp off on Luma
-        d2.Add("60", "p") 'Sharp off on Chroma over Luma
-        d2.Add("61", "q") 'Sharp on Color only
-        d2.Add("62", "r") 'Sharpen on Luma only
-        d2.Add("63", "s") 'Sharpen on Chroma also
-        d2.Add("64", "t") 'Screen 2 carries the luma
-        d2.Add("65", "u") 'Screen 1 carries the luma
-        d2.Add("66", "v") 'Screen 3 carries the luma
-        d2.Add("67", "w") 'Screen 1 fills the keyhole
-        d2.Add("68", "x") 'Screen 2 fills the keyhole
-        d2.Add("69", "y") 'Screen 3 fills the keyhole
-        d2.Add("6A", "z") 'Draw w/ 1 point
-        d2.Add("6B", ";") 'Draw w/ 3 point
+        d2.Add("1F", "O") 'Unmasks Screen 1
+        d2.Add("20", "P") 'Masks Screen 1
+        d2.Add("21", "Q") 'Stencils Screen 1
+        d2.Add("22", "R") 'Inverts Screen 1
+        d2.Add("23", "S") 'Unmasks Screen 2
+        d2.Add("24", "T") 'Masks Screen 2
+        d2.Add("25", "U") 'Stencils Screen 2
+        d2.Add("26", "V") 'Inverts Screen 2
+        d2.Add("27", "W") 'Unmasks Screen 3
+        d2.Add("28", "X") 'Masks Screen 3
+        d2.Add("29", "Y") 'Stencils Screen 3
+        d2.Add("2A", "Z") 'Inverts Screen 3
+        d2.Add("51", "a") 'CAM Composite On Screen 1
+        d2.Add("52", "b") 'CAM Composite On Screen 2
+        d2.Add("53", "c") 'CAM Composite On Screen 3
+        d2.Add("54", "d") 'Color Bars On Screen 1
+        d2.Add("55", "e") 'Color Bars On Screen 2
+        d2.Add("56", "f") 'Color Bars On Screen 3
+        d2.Add("57", "g") 'Preview Luma On Screen 1
+        d2.Add("58", "h") 'Preview Luma On Screen 2
+        d2.Add("59", "i") 'Preview Luma On Screen 3
+        d2.Add("5A", "j") 'Mask Box is Shown
+        d2.Add("5B", "k") 'Screen 1 Shown
+        d2.Add("5C", "l") 'Screen 2 Shown
+        d2.Add("5D", "m") 'Screen 3 Shown
+        d2.Add("5E", "n") 'Sharp off on Luma
+        d2.Add("5F", "o") 'Sharp off on Chroma over Luma
+        d2.Add("60", "p") 'Sharp on Color only
+        d2.Add("61", "q") 'Sharpen on Luma only
+        d2.Add("62", "r") 'Sharpen on Chroma also
+        d2.Add("63", "s") 'Screen 2 carries the luma
+        d2.Add("64", "t") 'Screen 1 carries the luma
+        d2.Add("65", "u") 'Screen 3 carries the luma
+        d2.Add("66", "v") 'Screen 1 fills the keyhole
+        d2.Add("67", "w") 'Screen 2 fills the keyhole
+        d2.Add("68", "x") 'Screen 3 fills the keyhole
+        d2.Add("69", "y") 'Draw w/ 1 point
+        d2.Add("6A", "z") 'Draw w/ 3 point
+        d2.Add("6B", ";") 'Regional Color Correction On
         d2.Add("6D", "/") 'Don't use this one, its the end
 
         'This sets rxChar() (the array that holds the receiving actions) to the feedback from holding i for 12 senconds

@@ -711,9 +711,8 @@ Partial Public Class Form1
             send_setting()
 
 
-        Else
-            ' Reached when the boost is at index 12 on any revision. It is also reached for every
-            ' index when neither CamRev2 nor CamRev3 is checked.
+        ElseIf SensUp_combo.SelectedIndex = 12 Then
+            ' Reached when the boost is at index 12 on any revision.
             Safety_Lock()
         End If
 

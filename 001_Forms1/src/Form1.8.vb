@@ -27,6 +27,8 @@ Partial Public Class Form1
                     strTemp = list_splitted(i)
                     iStart = InStr(strTemp, "=") + 1
                     iEnd = InStr(strTemp, vbCrLf)
+                    If iEnd = 0 Then iEnd = InStr(strTemp, vbLf)
+                    If iEnd = 0 Then iEnd = Len(strTemp) + 1
                     list_(i) = Mid(strTemp, iStart, (iEnd - iStart))
 
                     Select Case i

@@ -37,11 +37,12 @@ Partial Public Class Form1
                 ' while the value may.
                 valueStart = InStr(entry, "=") + 1
                 lineEnd = InStr(entry, vbCrLf)
-                ' The value runs from just after the first "=" up to the first CRLF in the entry.
-                ' For "key=12" followed by CRLF, "=" is at 4, so the value starts at 5, the CRLF
-                ' is at 7 and the length is 7 - 5 = 2, giving "12". Every entry, the last one in
-                ' the file included, must end with a CRLF. Without one, lineEnd is 0, the length
-                ' is negative and Mid throws.
+                If lineEnd = 0 Then lineEnd = InStr(entry, vbLf)
+                If lineEnd = 0 Then lineEnd = Len(entry) + 1
+                ' The value runs from just after the first "=" up to the first CRLF (or LF) in the
+                ' entry. For "key=12" followed by CRLF, "=" is at 4, so the value starts at 5, the
+                ' CRLF is at 7 and the length is 7 - 5 = 2, giving "12". An entry with no line end,
+                ' such as the last one in the file, runs to the end of the entry.
                 vals(I) = Mid(entry, valueStart, lineEnd - valueStart)
                 Select Case I
                     Case 1

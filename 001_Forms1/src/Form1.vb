@@ -296,7 +296,7 @@ Partial Public Class Form1
     ''' because class members take precedence over imports. Called on the UI thread, it blocks
     ''' painting, input and the Windows Forms timers for the whole delay.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     ''' <summary>
     ''' With no As clause, both names in this list are Object.
     ''' </summary>

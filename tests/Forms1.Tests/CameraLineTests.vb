@@ -55,6 +55,38 @@ Public Class CameraLineTests
     End Sub
 
     <Fact>
+    Public Sub MasksCAndDSendTheirOwnState()
+        Dim f = Form1Fixture.Form
+        f.MaskC_Check.Checked = False
+        f.MaskD_Check.Checked = False
+        f.MaskA_check.Checked = False
+        Dim after = Form1Fixture.CameraLines().Length
+        f.MaskC_Check.Checked = True
+        f.MaskD_Check.Checked = True
+        Assert.True(Arrived("02 21 1D 02 01 ", after))
+        Assert.True(Arrived("02 21 1D 03 01 ", after))
+    End Sub
+
+    <Fact>
+    Public Sub AReplyArrivingInPiecesIsReadWhole()
+        Dim f = Form1Fixture.Form
+        GetType(Global.Forms1.Form1).GetField("set_num", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 1)
+        f.rxChar(3) = ""
+        Dim reply As Byte() = {2, &H31, &H45, 0, &H11, 1, &H1F, &H10, &H10, &H10, &H10, &H10, &H10, &H10, &H10, &H10, 3, 0, 0}
+        Using camera As New IO.FileStream("CAM1", IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite)
+            camera.Write(reply, 0, 10)
+            camera.Flush()
+            Threading.Thread.Sleep(300)
+            camera.Write(reply, 10, 9)
+        End Using
+        For i = 1 To 40
+            If f.rxChar(3) = "1F" Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.Equal({"11", "1", "1F"}, {f.rxChar(1), f.rxChar(2), f.rxChar(3)})
+    End Sub
+
+    <Fact>
     Public Sub ReadFillsTheFormFromTheCameraReplies()
         Dim f = Form1Fixture.Form
         f.ColorBar_check.Checked = False

@@ -19,6 +19,13 @@ Public Class SettingsRoundTripTests
         f.BLC_ON_radio.Checked = True
         f.loc2_tl_radio.Checked = True
         f.Load_Settings(file)
+        Assert.True(f.BLC_Peak_radio.Checked)
+        Assert.True(f.loc2_br_radio.Checked)
+        ' The same file with LF line ends and none after its last entry.
+        IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace(vbCrLf, vbLf).TrimEnd())
+        f.BLC_ON_radio.Checked = True
+        f.loc2_tl_radio.Checked = True
+        f.Load_Settings(file)
         IO.File.Delete(file)
         Assert.True(f.BLC_Peak_radio.Checked)
         Assert.True(f.loc2_br_radio.Checked)
@@ -48,17 +55,21 @@ Public Class SettingsRoundTripTests
         f.NightVisionB_Check.Checked = True
         f.Pathtext.Text = "/tmp/video"
         f.Config_Save_button.PerformClick()
-        f.Type_BW_radio.Checked = True
-        f.ToolTip_Check.Checked = True
-        f.NightVisionB_Check.Checked = False
-        f.Pathtext.Text = "none"
-        f.Load_Config()
-        Dim loaded = {f.TYPE_COLOR_radio.Checked, f.ToolTip_Check.Checked, f.NightVisionB_Check.Checked}
-        Dim path = f.Pathtext.Text
+        Dim saved = IO.File.ReadAllText("config.ini")
+        Dim loaded As New List(Of Object())
+        ' As saved, then with LF line ends and none after the last entry.
+        For Each contents In {saved, saved.Replace(vbCrLf, vbLf).TrimEnd()}
+            IO.File.WriteAllText("config.ini", contents)
+            f.Type_BW_radio.Checked = True
+            f.ToolTip_Check.Checked = True
+            f.NightVisionB_Check.Checked = False
+            f.Pathtext.Text = "none"
+            f.Load_Config()
+            loaded.Add(New Object() {f.TYPE_COLOR_radio.Checked, f.ToolTip_Check.Checked, f.NightVisionB_Check.Checked, f.Pathtext.Text})
+        Next
         IO.File.WriteAllText("config.ini", startConfig)
         f.Load_Config()
-        Assert.Equal({True, False, True}, loaded)
-        Assert.Equal("/tmp/video", path)
+        Assert.All(loaded, Sub(l) Assert.Equal(New Object() {True, False, True, "/tmp/video"}, l))
     End Sub
 
     <Fact>

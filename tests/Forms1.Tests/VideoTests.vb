@@ -107,6 +107,19 @@ Public Class VideoTests
                 Assert.Equal(New Drawing.Size(800, 600), image.Size)
             End Using
         Next
+        ' A save that fails is shown, and the frame grabber is let go.
+        Directory.Delete(d, True)
+        Dim shown = ""
+        Dim close As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler close.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
+                                   If box IsNot Nothing Then shown = box.Text : box.DialogResult = DialogResult.OK
+                               End Sub
+        close.Start()
+        f.FrameCap_button.PerformClick()
+        close.Dispose()
+        Assert.Equal("Error", shown)
+        Assert.Null(f.GenericFilter1.InputPin.Source)
     End Sub
 
     <Fact>
@@ -139,6 +152,9 @@ Public Class VideoTests
     <Fact>
     Public Sub Chosen_video_size_reaches_the_capture_and_the_preview()
         Dim f = Form1Fixture.Form
+        Using unchosen As New Global.Forms1.Form1()
+            Assert.Equal(New Drawing.Size(640, 480), New Drawing.Size(unchosen.Video_Dev.VideoSize.Width, unchosen.Video_Dev.VideoSize.Height))
+        End Using
         f.Video_Tab.SelectedTab = f.TabPage7
         f.VMode_size_Combo.SelectedIndex = 3
         Dim frame As New TaskCompletionSource(Of VideoBuffer)

@@ -38,7 +38,10 @@ public class VideoLabTests
         layer.Markers.Insert(0, new DrawMarker { X = 7, Y = 8 });
         layer.Markers.Add(2);
         layer.Markers.Remove(3);
+        layer.CoordinateMode = Ixvotix.SignalLab.CoordinateMode.Normalized;
         layer.EndInit();
+
+        Assert.Equal(Ixvotix.SignalLab.CoordinateMode.Normalized, layer.CoordinateMode);
 
         Assert.Equal(1, layer.Markers.IndexOf(first));
         Assert.Equal(new[] { 7, 3, 0 }, Enumerable.Range(0, 3).Select(i => layer.Markers[i].X));

@@ -102,6 +102,16 @@ public DrawMarkers Markers
 [System.ComponentModel.Description("Specifies the coordinate mode.")]
 public Ixvotix.SignalLab.CoordinateMode CoordinateMode
 {
+	get
+	{
+		if( __VCL_TMP_Storage__ != null )
+			return __VCL_TMP_Storage__.CoordinateMode.Get();
+			
+		else if( Get_Own_Handle() != 0 )
+			return (Ixvotix.SignalLab.CoordinateMode)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "CoordinateMode" );
+			
+		return Ixvotix.SignalLab.CoordinateMode.Normalized;
+	}
 	set
 	{
 		if( ( Get_Own_Handle() == 0 ) && ( __VCL_TMP_Storage__ == null ) )
