@@ -25,6 +25,20 @@ Public Module Form1Fixture
         End Get
     End Property
 
+    ''' <summary>Runs the action, answering OK to each message box it shows; returns the last box's title.</summary>
+    Public Function AnsweringBoxes(action As Action) As String
+        Dim shown = ""
+        Using answer As New Windows.Forms.Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
+                                        If box IsNot Nothing Then shown = box.Text : box.DialogResult = DialogResult.OK
+                                    End Sub
+            answer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
     ''' <summary>What the camera stand-in printed so far: one line per frame, hex and "CRC ok"/"CRC bad".</summary>
     Public Function CameraLines() As String()
         SyncLock Received

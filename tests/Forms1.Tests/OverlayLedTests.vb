@@ -27,15 +27,8 @@ Public Class OverlayLedTests
         f.SensUp_combo.SelectedIndex = 0
         f.SensUp_combo.SelectedIndex = 12
         Assert.Equal(Color.Yellow, f.LED1.BackColor)
-        Dim confirm As New Timer With {.Interval = 100}
-        AddHandler confirm.Tick, Sub()
-                                     Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
-                                     If box IsNot Nothing Then box.DialogResult = DialogResult.OK
-                                 End Sub
-        confirm.Start()
         Dim p = f.LED1.Location + New Size(f.LED1.Size.Width \ 2, f.LED1.Size.Height \ 2)
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ShapeContainer6, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
-        confirm.Dispose()
+        Form1Fixture.AnsweringBoxes(Sub() GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ShapeContainer6, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)}))
         Assert.Equal(Color.Lime, f.LED1.BackColor)
     End Sub
 

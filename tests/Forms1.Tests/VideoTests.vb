@@ -109,16 +109,7 @@ Public Class VideoTests
         Next
         ' A save that fails is shown, and the frame grabber is let go.
         Directory.Delete(d, True)
-        Dim shown = ""
-        Dim close As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler close.Tick, Sub()
-                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(o) o.Modal)
-                                   If box IsNot Nothing Then shown = box.Text : box.DialogResult = DialogResult.OK
-                               End Sub
-        close.Start()
-        f.FrameCap_button.PerformClick()
-        close.Dispose()
-        Assert.Equal("Error", shown)
+        Assert.Equal("Error", Form1Fixture.AnsweringBoxes(Sub() f.FrameCap_button.PerformClick()))
         Assert.Null(f.GenericFilter1.InputPin.Source)
     End Sub
 
