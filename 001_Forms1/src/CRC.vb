@@ -1,4 +1,4 @@
-' The CRC that calc_crc (Form1.11.vb) puts at the end of every camera frame. InitCustom sets the
+' The CRC that calc_crc (Form1.SendSettings.vb) puts at the end of every camera frame. InitCustom sets the
 ' model: width, polynomial, reflected input and output, initial value and final XOR.
 Namespace Global
     Public Class CRC
