@@ -630,7 +630,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Sense, Zoom, Camera Rev, Highlight Reduction"
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SensUp_combo.SelectedIndexChanged
+    Private Sub SensUp_combo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SensUp_combo.SelectedIndexChanged
         WSenseUp()
     End Sub
     ''' <summary>

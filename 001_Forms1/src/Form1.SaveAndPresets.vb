@@ -440,7 +440,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CheckBox47_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEC_52.CheckedChanged
+    Private Sub TEC_52_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TEC_52.CheckedChanged
         ' TECs holds the on/off flag and TECVal holds the value for the same cell (1, 4). Both
         ' change together, and clearing the box sets both back to 0, before settec_rows runs.
         If TEC_52.Checked = True Then

@@ -485,7 +485,7 @@ Partial Public Class Form1
         Dim i As Integer
 
     End Sub
-    Private Sub zoom_numeric_ValueChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoom_numeric.ValueChanged
+    Private Sub zoom_numeric_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoom_numeric.ValueChanged
         wzoom_numeric()
 
     End Sub
