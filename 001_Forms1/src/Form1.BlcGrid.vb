@@ -777,8 +777,7 @@ Partial Public Class Form1
         ' The name is cleared so the dialog does not open with the file from an earlier pick
         ' already selected.
         OpenFileDialog1.FileName = ""
-        Dim path As String = Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = path
+        OpenFileDialog1.InitialDirectory = Directory.GetCurrentDirectory()
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' This check runs only after OK, and ensures Load_Settings is called with a path.
             If OpenFileDialog1.FileName IsNot Nothing Then

@@ -161,7 +161,6 @@ Partial Public Class Form1
                 SomeBytes(2) = 15
         End Select
         send_setting()
-        Dim ua As Integer
 
     End Sub
 
@@ -625,7 +624,6 @@ Partial Public Class Form1
 
         End Select
         send_setting()
-        Dim ua As Integer
     End Sub
 #End Region
 
@@ -669,7 +667,6 @@ Partial Public Class Form1
         End If
     End Sub
     Public Sub WSenseUp()
-        Dim ua As Integer
         ' On revision 2, any boost other than index 12 disables the integration combo and puts it
         ' back to index 0.
         If SensUp_combo.SelectedIndex <> 12 And CamRev2_radio.Checked = True Then
@@ -1015,8 +1012,7 @@ Partial Public Class Form1
     Private Sub Reset_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reset_button.Click
 
         ' Button2 makes No the default, so pressing Enter does not reset the camera.
-        Dim messagect As Object = MessageBox.Show("Are you sure you wish to reset the camera configurations.  Doing so will reset all camera settings to factory default.", "WARNING", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
-        If messagect = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show("Are you sure you wish to reset the camera configurations.  Doing so will reset all camera settings to factory default.", "WARNING", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
             ' Only a Yes answer sends command 32 with 0. The fourth position keeps whatever the
             ' previous command left in it.
             WBuff(2) = Chr(32)

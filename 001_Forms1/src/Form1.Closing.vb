@@ -19,13 +19,10 @@ Partial Public Class Form1
     ''' ahead.
     ''' </summary>
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim result As Object
-
         ' Button2 (No) is the default, so pressing Enter at this prompt keeps the program open
         ' instead of exiting.
-        result = MessageBox.Show("Are you sure you wish to exit the program?", "WARNING", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
         ' Only a No answer cancels the close. Any other result lets it proceed.
-        If result = System.Windows.Forms.DialogResult.No Then           'Stops the exit
+        If MessageBox.Show("Are you sure you wish to exit the program?", "WARNING", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = System.Windows.Forms.DialogResult.No Then           'Stops the exit
             e.Cancel = True
         Else
             ' Cancel is cleared explicitly so the close continues even if it was set to True

@@ -14,7 +14,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Sub Save_config()
-        Dim tmp As DialogResult
         SaveFileDialog1.Filter = _
              "PelveDex files (*.mc)|*.mc|" & _
              "All files (*.*)|*.*"
@@ -24,15 +23,11 @@ Partial Public Class Form1
         ' the preset .mc files are opened by bare name, so they resolve against that directory.
         SaveFileDialog1.RestoreDirectory = True
 
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        SaveFileDialog1.InitialDirectory = curdir
+        SaveFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
 
-
-        tmp = SaveFileDialog1.ShowDialog()
 
         ' On Cancel nothing is written and any existing file is left untouched.
-        If tmp = DialogResult.OK Then
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             If SaveFileDialog1.FileName IsNot Nothing Then
                 ' The first write passes False and starts a new file. Every later write passes
                 ' True and appends one "[Key]=value" line. Each call opens and closes the file, so
@@ -336,9 +331,7 @@ Partial Public Class Form1
     ''' push the result to the camera with SendToCamera.
     ''' </summary>
     Private Sub DeepSky_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeepSky_button.Click
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = curdir
+        OpenFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
         ' Load_Settings receives only the bare name "deepsky.mc", which resolves against the
         ' current directory. InitialDirectory affects only the dialog, and the dialog is not shown
         ' on this path.
@@ -349,36 +342,28 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Planetary_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Planetary_Button.Click
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = curdir
+        OpenFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
         OpenFileDialog1.FileName = "planetary.mc"
         Load_Settings(OpenFileDialog1.FileName)
         SendToCamera()
     End Sub
 
     Private Sub Moon_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Moon_Button.Click
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = curdir
+        OpenFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
         OpenFileDialog1.FileName = "moon.mc"
         Load_Settings(OpenFileDialog1.FileName)
         SendToCamera()
     End Sub
 
     Private Sub Solar_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solar_Button.Click
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = curdir
+        OpenFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
         OpenFileDialog1.FileName = "solar.mc"
         Load_Settings(OpenFileDialog1.FileName)
         SendToCamera()
     End Sub
 
     Private Sub UserDef_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserDef_Button.Click
-        Dim curdir As String
-        curdir = System.IO.Directory.GetCurrentDirectory()
-        OpenFileDialog1.InitialDirectory = curdir
+        OpenFileDialog1.InitialDirectory = System.IO.Directory.GetCurrentDirectory()
         OpenFileDialog1.FileName = "userdef.mc"
         Load_Settings(OpenFileDialog1.FileName)
         SendToCamera()

@@ -401,7 +401,6 @@ Partial Public Class Form1
                 SomeBytes(3) = 0
         End Select
         send_setting()
-        Dim i As Integer
 
     End Sub
 
@@ -482,7 +481,6 @@ Partial Public Class Form1
                 SomeBytes(3) = 1
         End Select
         send_setting()
-        Dim i As Integer
 
     End Sub
     Private Sub zoom_numeric_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zoom_numeric.ValueChanged
@@ -660,7 +658,6 @@ Partial Public Class Form1
 
         End Select
         send_setting()
-        Dim i As Integer
 
     End Sub
 
@@ -689,7 +686,6 @@ Partial Public Class Form1
                 SomeBytes(3) = 2
         End Select
         send_setting()
-        Dim i As Integer
 
     End Sub
 

@@ -320,8 +320,7 @@ Partial Public Class Form1
     'This block defines the filepath for a video saved
     Private Sub Path_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Path_Button.Click
         SaveFileDialog1.RestoreDirectory = True
-        Dim curDir As String = IO.Directory.GetCurrentDirectory()
-        SaveFileDialog1.InitialDirectory = curDir
+        SaveFileDialog1.InitialDirectory = IO.Directory.GetCurrentDirectory()
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If Not SaveFileDialog1.FileName Is Nothing Then
                 ' The chosen file name is used as a prefix. Right_Now appends a timestamp and
@@ -534,8 +533,7 @@ Partial Public Class Form1
     'This block defines the filepath for a captured still image
     Private Sub Cap_Path_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cap_Path_Button.Click
         SaveFileDialog1.RestoreDirectory = True
-        Dim curDir As String = IO.Directory.GetCurrentDirectory()
-        SaveFileDialog1.InitialDirectory = curDir
+        SaveFileDialog1.InitialDirectory = IO.Directory.GetCurrentDirectory()
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If Not SaveFileDialog1.FileName Is Nothing Then
                 photo_path = SaveFileDialog1.FileName
@@ -625,13 +623,10 @@ Partial Public Class Form1
 
     'This block is the Timer LED.  This uses the Timer3 to countdown the page saying how long until it is safe to continue without starting off fresh.
     Private Sub LED1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LED1.Click
-        Dim Response As Object
-
         ' Yellow means the countdown is running. vbDefaultButton2 makes Cancel the default, so
         ' pressing Enter does not end it.
         If LED1.BackColor = Color.Yellow Then
-            Response = MsgBox("WARNING! Stopping the safety timer can cause your camera to crash.  Only perform this operation when it is safe to do so.", vbQuestion + vbOKCancel + vbDefaultButton2, "Warning")
-            If Response = vbOK Then
+            If MsgBox("WARNING! Stopping the safety timer can cause your camera to crash.  Only perform this operation when it is safe to do so.", vbQuestion + vbOKCancel + vbDefaultButton2, "Warning") = vbOK Then
                 Safety_Unlock()
 
             End If
@@ -707,8 +702,7 @@ Partial Public Class Form1
         ' Only checking the box asks for confirmation; unchecking it does nothing here.
         If DisableSafetyCheck.Checked Then
             ' vbDefaultButton2 makes Cancel the default button.
-            Response = MsgBox("WARNING! This will permanently disable the Safety Lock.  This can result in locking up your camera.  This operation should only be performed by advanced users.", vbQuestion + vbOKCancel + vbDefaultButton2, "Warning")
-            If Response = vbOK Then
+            If MsgBox("WARNING! This will permanently disable the Safety Lock.  This can result in locking up your camera.  This operation should only be performed by advanced users.", vbQuestion + vbOKCancel + vbDefaultButton2, "Warning") = vbOK Then
                 ' The box is already checked, so this assignment raises no event.
                 DisableSafetyCheck.Checked = True
             Else
