@@ -743,16 +743,14 @@ Partial Public Class Form1
         ' WBuff carries the same command as SomeBytes, shifted one index higher. Here the command
         ' sits at WBuff(2) / SomeBytes(1), and the six rows fill WBuff(3..8) / SomeBytes(2..7).
         WBuff(2) = Chr(&H19)
-        ' Hex gives "85" for 133; adding "&H" gives "&H85", and VB converts that string back to
-        ' the Integer 133. Chr therefore receives the row sum unchanged. Chr maps values 128 to
-        ' 255 through the system ANSI code page, so the character in WBuff can differ from the
-        ' byte in SomeBytes.
-        WBuff(3) = Chr("&H" & Hex(blcrow1))
-        WBuff(4) = Chr("&H" & Hex(blcrow2))
-        WBuff(5) = Chr("&H" & Hex(blcrow3))
-        WBuff(6) = Chr("&H" & Hex(blcrow4))
-        WBuff(7) = Chr("&H" & Hex(blcrow5))
-        WBuff(8) = Chr("&H" & Hex(blcrow6))
+        ' Chr maps values 128 to 255 through the system ANSI code page, so the character in WBuff
+        ' can differ from the byte in SomeBytes.
+        WBuff(3) = Chr(blcrow1)
+        WBuff(4) = Chr(blcrow2)
+        WBuff(5) = Chr(blcrow3)
+        WBuff(6) = Chr(blcrow4)
+        WBuff(7) = Chr(blcrow5)
+        WBuff(8) = Chr(blcrow6)
 
         SomeBytes(1) = &H19
         ' CType from Object to Byte throws OverflowException if a row sum is above 255 or below 0,

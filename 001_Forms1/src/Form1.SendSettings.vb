@@ -446,8 +446,7 @@ Partial Public Class Form1
         'Now Init custom algorithm
         Dim crc_object As New CRC(CRC.CRCalgorithm.CRCProgrammable)
 
-        ' 0x8005 goes through CStr and UInt32.Parse, which gives the same number, 32773.
-        crc_object.InitCustom(1, 16, UInt32.Parse(CStr(&H8005)), True, True, UInt32.Parse(CStr(0)), UInt32.Parse(CStr(0)))
+        crc_object.InitCustom(1, 16, &H8005UI, True, True, 0UI, 0UI)
 
         Dim ms As New System.IO.MemoryStream(SomeBytes) 'Creates data stream
         Dim br As New System.IO.BinaryReader(ms) 'Reads stream data

@@ -34,14 +34,12 @@ Partial Public Class Form1
         ' SomeBytes(1). The command byte 72 equals Asc("H"). Positions not written here keep
         ' whatever the previous command left.
         WBuff(2) = "H"c
-        ' Hex and the "&H" prefix give back the same number, so this equals Chr(tecrow1). For
-        ' example, 200 becomes "C8", then "&HC8", then 200.
-        WBuff(3) = Chr("&H" + Hex(tecrow1))
-        WBuff(4) = Chr("&H" + Hex(tecrow2))
-        WBuff(5) = Chr("&H" + Hex(tecrow3))
-        WBuff(6) = Chr("&H" + Hex(tecrow4))
-        WBuff(7) = Chr("&H" + Hex(tecrow5))
-        WBuff(8) = Chr("&H" + Hex(tecrow6))
+        WBuff(3) = Chr(tecrow1)
+        WBuff(4) = Chr(tecrow2)
+        WBuff(5) = Chr(tecrow3)
+        WBuff(6) = Chr(tecrow4)
+        WBuff(7) = Chr(tecrow5)
+        WBuff(8) = Chr(tecrow6)
 
         ' Assigning an Object to a Byte converts it at run time, so a non-numeric row value fails
         ' here rather than being sent.
