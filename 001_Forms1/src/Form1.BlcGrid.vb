@@ -18,84 +18,84 @@ Partial Public Class Form1
         whgain()
     End Sub
     ''' <summary>
-    ''' Builds the horizontal gain command and sends it. SomeBytes and WBuff carry the same bytes,
-    ''' but WBuff is shifted one slot up: SomeBytes(1) matches WBuff(2), and so on.
+    ''' Builds the horizontal gain command and sends it. CrcBytes and WBuff carry the same bytes,
+    ''' but WBuff is shifted one slot up: CrcBytes(1) matches WBuff(2), and so on.
     ''' </summary>
     Sub whgain()
 
 
         ' The first two bytes, 29 and 21, are shared with the vertical gain command. The third
         ' byte, 1, picks horizontal; wvgain uses 2.
-        SomeBytes(1) = 29
-        SomeBytes(2) = 21
-        SomeBytes(3) = 1
+        CrcBytes(1) = 29
+        CrcBytes(2) = 21
+        CrcBytes(3) = 1
 
-        ' Keep these three in step with SomeBytes(1) to SomeBytes(3). Both buffers are filled
+        ' Keep these three in step with CrcBytes(1) to CrcBytes(3). Both buffers are filled
         ' before send_setting, so neither may be left half-written.
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(21)
         WBuff(4) = Chr(1)
         ' Each case sends the spinner value itself as the data byte, e.g. 7 gives Chr(7) and 7. A
-        ' value that is not a whole number from 0 to 18 matches no case, so SomeBytes(4) and
+        ' value that is not a whole number from 0 to 18 matches no case, so CrcBytes(4) and
         ' WBuff(5) keep what the previous command left there. The command is still sent.
         Select Case HGAIN_numeric.Value
             Case 0
                 WBuff(5) = Chr(0)
-                SomeBytes(4) = 0
+                CrcBytes(4) = 0
             Case 1
                 WBuff(5) = Chr(1)
-                SomeBytes(4) = 1
+                CrcBytes(4) = 1
             Case 2
                 WBuff(5) = Chr(2)
-                SomeBytes(4) = 2
+                CrcBytes(4) = 2
             Case 3
                 WBuff(5) = Chr(3)
-                SomeBytes(4) = 3
+                CrcBytes(4) = 3
             Case 4
                 WBuff(5) = Chr(4)
-                SomeBytes(4) = 4
+                CrcBytes(4) = 4
             Case 5
                 WBuff(5) = Chr(5)
-                SomeBytes(4) = 5
+                CrcBytes(4) = 5
             Case 6
                 WBuff(5) = Chr(6)
-                SomeBytes(4) = 6
+                CrcBytes(4) = 6
             Case 7
                 WBuff(5) = Chr(7)
-                SomeBytes(4) = 7
+                CrcBytes(4) = 7
             Case 8
                 WBuff(5) = Chr(8)
-                SomeBytes(4) = 8
+                CrcBytes(4) = 8
             Case 9
                 WBuff(5) = Chr(9)
-                SomeBytes(4) = 9
+                CrcBytes(4) = 9
             Case 10
                 WBuff(5) = Chr(10)
-                SomeBytes(4) = 10
+                CrcBytes(4) = 10
             Case 11
                 WBuff(5) = Chr(11)
-                SomeBytes(4) = 11
+                CrcBytes(4) = 11
             Case 12
                 WBuff(5) = Chr(12)
-                SomeBytes(4) = 12
+                CrcBytes(4) = 12
             Case 13
                 WBuff(5) = Chr(13)
-                SomeBytes(4) = 13
+                CrcBytes(4) = 13
             Case 14
                 WBuff(5) = Chr(14)
-                SomeBytes(4) = 14
+                CrcBytes(4) = 14
             Case 15
                 WBuff(5) = Chr(15)
-                SomeBytes(4) = 15
+                CrcBytes(4) = 15
             Case 16
                 WBuff(5) = Chr(16)
-                SomeBytes(4) = 16
+                CrcBytes(4) = 16
             Case 17
                 WBuff(5) = Chr(17)
-                SomeBytes(4) = 17
+                CrcBytes(4) = 17
             Case 18
                 WBuff(5) = Chr(18)
-                SomeBytes(4) = 18
+                CrcBytes(4) = 18
         End Select
         ' This runs on every ValueChanged, so each spinner step sends one command to the camera.
         send_setting()
@@ -111,11 +111,11 @@ Partial Public Class Form1
     Sub wvgain()
 
 
-        SomeBytes(1) = 29
-        SomeBytes(2) = 21
+        CrcBytes(1) = 29
+        CrcBytes(2) = 21
         ' This selector byte is the only thing that tells the camera this is vertical gain rather
         ' than horizontal.
-        SomeBytes(3) = 2
+        CrcBytes(3) = 2
 
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(21)
@@ -123,61 +123,61 @@ Partial Public Class Form1
         Select Case VGAIN_numeric.Value
             Case 0
                 WBuff(5) = Chr(0)
-                SomeBytes(4) = 0
+                CrcBytes(4) = 0
             Case 1
                 WBuff(5) = Chr(1)
-                SomeBytes(4) = 1
+                CrcBytes(4) = 1
             Case 2
                 WBuff(5) = Chr(2)
-                SomeBytes(4) = 2
+                CrcBytes(4) = 2
             Case 3
                 WBuff(5) = Chr(3)
-                SomeBytes(4) = 3
+                CrcBytes(4) = 3
             Case 4
                 WBuff(5) = Chr(4)
-                SomeBytes(4) = 4
+                CrcBytes(4) = 4
             Case 5
                 WBuff(5) = Chr(5)
-                SomeBytes(4) = 5
+                CrcBytes(4) = 5
             Case 6
                 WBuff(5) = Chr(6)
-                SomeBytes(4) = 6
+                CrcBytes(4) = 6
             Case 7
                 WBuff(5) = Chr(7)
-                SomeBytes(4) = 7
+                CrcBytes(4) = 7
             Case 8
                 WBuff(5) = Chr(8)
-                SomeBytes(4) = 8
+                CrcBytes(4) = 8
             Case 9
                 WBuff(5) = Chr(9)
-                SomeBytes(4) = 9
+                CrcBytes(4) = 9
             Case 10
                 WBuff(5) = Chr(10)
-                SomeBytes(4) = 10
+                CrcBytes(4) = 10
             Case 11
                 WBuff(5) = Chr(11)
-                SomeBytes(4) = 11
+                CrcBytes(4) = 11
             Case 12
                 WBuff(5) = Chr(12)
-                SomeBytes(4) = 12
+                CrcBytes(4) = 12
             Case 13
                 WBuff(5) = Chr(13)
-                SomeBytes(4) = 13
+                CrcBytes(4) = 13
             Case 14
                 WBuff(5) = Chr(14)
-                SomeBytes(4) = 14
+                CrcBytes(4) = 14
             Case 15
                 WBuff(5) = Chr(15)
-                SomeBytes(4) = 15
+                CrcBytes(4) = 15
             Case 16
                 WBuff(5) = Chr(16)
-                SomeBytes(4) = 16
+                CrcBytes(4) = 16
             Case 17
                 WBuff(5) = Chr(17)
-                SomeBytes(4) = 17
+                CrcBytes(4) = 17
             Case 18
                 WBuff(5) = Chr(18)
-                SomeBytes(4) = 18
+                CrcBytes(4) = 18
         End Select
         send_setting()
     End Sub
@@ -189,7 +189,7 @@ Partial Public Class Form1
         wpriority_sense()
     End Sub
     ''' <summary>
-    ''' Only three bytes are written here. SomeBytes(4) and WBuff(5) are left as the last command
+    ''' Only three bytes are written here. CrcBytes(4) and WBuff(5) are left as the last command
     ''' set them.
     ''' </summary>
     Sub wpriority_sense()
@@ -197,9 +197,9 @@ Partial Public Class Form1
         ' option in the group is chosen, and that option sends its own command.
         If Sense_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 6
-            SomeBytes(3) = 1
+            CrcBytes(1) = 29
+            CrcBytes(2) = 6
+            CrcBytes(3) = 1
             WBuff(3) = Chr(6)
             WBuff(4) = Chr(1)
             send_setting()

@@ -74,13 +74,13 @@ Partial Public Class Form1
         ' makes only the newly checked radio send.
         If ALC_radio.Checked = True Then
             ALC_combo.Enabled = True
-            ' WBuff holds the command code at 2 and its values at 3 and 4. SomeBytes holds the
+            ' WBuff holds the command code at 2 and its values at 3 and 4. CrcBytes holds the
             ' same numbers at 1, 2 and 3, one index lower. Both are filled before send_setting.
             ' Only two positions are set here, so the third keeps whatever the previous command
             ' left in it.
             WBuff(2) = Chr(18)
-            SomeBytes(1) = 18
-            SomeBytes(2) = 0
+            CrcBytes(1) = 18
+            CrcBytes(2) = 0
             WBuff(3) = Chr(0)
             send_setting()
         End If
@@ -93,8 +93,8 @@ Partial Public Class Form1
         If ELC_radio.Checked = True Then
             ALC_combo.Enabled = False
             WBuff(2) = Chr(18)
-            SomeBytes(1) = 18
-            SomeBytes(2) = 1
+            CrcBytes(1) = 18
+            CrcBytes(2) = 1
             WBuff(3) = Chr(1)
             send_setting()
         End If
@@ -105,60 +105,60 @@ Partial Public Class Form1
     End Sub
     Public Sub walc_combo()
         ' Command 21 carries the ALC level as the combo index itself. Index 5 gives WBuff(3) =
-        ' Chr(5) and SomeBytes(2) = 5.
+        ' Chr(5) and CrcBytes(2) = 5.
         WBuff(2) = Chr(21)
-        SomeBytes(1) = 21
+        CrcBytes(1) = 21
         ' Only indexes 0 to 15 match. With no selection (-1) or a higher index, no case runs and
         ' the value left by the previous command is sent with code 21.
         Select Case ALC_combo.SelectedIndex
             Case 0
                 WBuff(3) = Chr(0)
-                SomeBytes(2) = 0
+                CrcBytes(2) = 0
             Case 1
                 WBuff(3) = Chr(1)
-                SomeBytes(2) = 1
+                CrcBytes(2) = 1
             Case 2
                 WBuff(3) = Chr(2)
-                SomeBytes(2) = 2
+                CrcBytes(2) = 2
             Case 3
                 WBuff(3) = Chr(3)
-                SomeBytes(2) = 3
+                CrcBytes(2) = 3
             Case 4
                 WBuff(3) = Chr(4)
-                SomeBytes(2) = 4
+                CrcBytes(2) = 4
             Case 5
                 WBuff(3) = Chr(5)
-                SomeBytes(2) = 5
+                CrcBytes(2) = 5
             Case 6
                 WBuff(3) = Chr(6)
-                SomeBytes(2) = 6
+                CrcBytes(2) = 6
             Case 7
                 WBuff(3) = Chr(7)
-                SomeBytes(2) = 7
+                CrcBytes(2) = 7
             Case 8
                 WBuff(3) = Chr(8)
-                SomeBytes(2) = 8
+                CrcBytes(2) = 8
             Case 9
                 WBuff(3) = Chr(9)
-                SomeBytes(2) = 9
+                CrcBytes(2) = 9
             Case 10
                 WBuff(3) = Chr(10)
-                SomeBytes(2) = 10
+                CrcBytes(2) = 10
             Case 11
                 WBuff(3) = Chr(11)
-                SomeBytes(2) = 11
+                CrcBytes(2) = 11
             Case 12
                 WBuff(3) = Chr(12)
-                SomeBytes(2) = 12
+                CrcBytes(2) = 12
             Case 13
                 WBuff(3) = Chr(13)
-                SomeBytes(2) = 13
+                CrcBytes(2) = 13
             Case 14
                 WBuff(3) = Chr(14)
-                SomeBytes(2) = 14
+                CrcBytes(2) = 14
             Case 15
                 WBuff(3) = Chr(15)
-                SomeBytes(2) = 15
+                CrcBytes(2) = 15
         End Select
         send_setting()
 
@@ -168,38 +168,38 @@ Partial Public Class Form1
         walc_numeric()
     End Sub
     Public Sub walc_numeric()
-        SomeBytes(1) = 23
+        CrcBytes(1) = 23
         WBuff(2) = Chr(23)
         ' Value is a Decimal compared against whole numbers. A fractional value or anything above
         ' 8 matches no case, and the earlier value goes out with code 23.
         Select Case ALC_Numeric.Value
             Case 0
                 WBuff(3) = Chr(0)
-                SomeBytes(2) = 0
+                CrcBytes(2) = 0
             Case 1
                 WBuff(3) = Chr(1)
-                SomeBytes(2) = 1
+                CrcBytes(2) = 1
             Case 2
                 WBuff(3) = Chr(2)
-                SomeBytes(2) = 2
+                CrcBytes(2) = 2
             Case 3
                 WBuff(3) = Chr(3)
-                SomeBytes(2) = 3
+                CrcBytes(2) = 3
             Case 4
                 WBuff(3) = Chr(4)
-                SomeBytes(2) = 4
+                CrcBytes(2) = 4
             Case 5
                 WBuff(3) = Chr(5)
-                SomeBytes(2) = 5
+                CrcBytes(2) = 5
             Case 6
                 WBuff(3) = Chr(6)
-                SomeBytes(2) = 6
+                CrcBytes(2) = 6
             Case 7
                 WBuff(3) = Chr(7)
-                SomeBytes(2) = 7
+                CrcBytes(2) = 7
             Case 8
                 WBuff(3) = Chr(8)
-                SomeBytes(2) = 8
+                CrcBytes(2) = 8
         End Select
 
         send_setting()
@@ -265,9 +265,9 @@ Partial Public Class Form1
             WBuff(2) = Chr(24)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(2)
-            SomeBytes(1) = 24
-            SomeBytes(2) = 0
-            SomeBytes(3) = 2
+            CrcBytes(1) = 24
+            CrcBytes(2) = 0
+            CrcBytes(3) = 2
             send_setting()
         End If
     End Sub
@@ -327,9 +327,9 @@ Partial Public Class Form1
     Public Sub wblc_radio()
         If BLC_ON_radio.Checked = True Then
             WBuff(2) = Chr(24)
-            SomeBytes(1) = 24
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = 24
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
             send_setting()
@@ -360,9 +360,9 @@ Partial Public Class Form1
             WBuff(4) = Chr(0)
 
 
-            SomeBytes(1) = 26
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = 26
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
 
             send_setting()
         End If
@@ -382,9 +382,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
 
-            SomeBytes(1) = 26
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = 26
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
 
             send_setting()
         End If
@@ -407,9 +407,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(2)
 
-            SomeBytes(1) = 26
-            SomeBytes(2) = 0
-            SomeBytes(3) = 2
+            CrcBytes(1) = 26
+            CrcBytes(2) = 0
+            CrcBytes(3) = 2
 
             send_setting()
         End If
@@ -540,9 +540,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(2)
 
-            SomeBytes(1) = 27
-            SomeBytes(2) = 0
-            SomeBytes(3) = 2
+            CrcBytes(1) = 27
+            CrcBytes(2) = 0
+            CrcBytes(3) = 2
 
 
             send_setting()
@@ -562,9 +562,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
 
-            SomeBytes(1) = 27
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = 27
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
 
             send_setting()
         End If
@@ -583,9 +583,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
 
-            SomeBytes(1) = 27
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = 27
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
             send_setting()
         End If
     End Sub
@@ -608,19 +608,19 @@ Partial Public Class Form1
         WBuff(2) = Chr(27)
         WBuff(3) = Chr(1)
 
-        SomeBytes(1) = 27
-        SomeBytes(2) = 1
+        CrcBytes(1) = 27
+        CrcBytes(2) = 1
 
         Select Case WB_combo.SelectedIndex
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
 
         End Select
         send_setting()
@@ -701,10 +701,10 @@ Partial Public Class Form1
             ' so this branch sends twice.
             WBuff(2) = Chr(28)
             WBuff(3) = Chr(0)
-            SomeBytes(1) = 28
-            SomeBytes(2) = 0
+            CrcBytes(1) = 28
+            CrcBytes(2) = 0
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
             send_setting()
 
 
@@ -714,38 +714,38 @@ Partial Public Class Form1
         End If
 
 
-        SomeBytes(1) = 17
+        CrcBytes(1) = 17
         WBuff(2) = Chr(17)
-        ' WBuff takes the index directly. SomeBytes(2) is set only for indexes 0 to 12 and
+        ' WBuff takes the index directly. CrcBytes(2) is set only for indexes 0 to 12 and
         ' otherwise keeps its earlier value.
         WBuff(3) = Chr(SensUp_combo.SelectedIndex)
         Select Case SensUp_combo.SelectedIndex
             Case 0
-                SomeBytes(2) = 0
+                CrcBytes(2) = 0
             Case 1
-                SomeBytes(2) = 1
+                CrcBytes(2) = 1
             Case 2
-                SomeBytes(2) = 2
+                CrcBytes(2) = 2
             Case 3
-                SomeBytes(2) = 3
+                CrcBytes(2) = 3
             Case 4
-                SomeBytes(2) = 4
+                CrcBytes(2) = 4
             Case 5
-                SomeBytes(2) = 5
+                CrcBytes(2) = 5
             Case 6
-                SomeBytes(2) = 6
+                CrcBytes(2) = 6
             Case 7
-                SomeBytes(2) = 7
+                CrcBytes(2) = 7
             Case 8
-                SomeBytes(2) = 8
+                CrcBytes(2) = 8
             Case 9
-                SomeBytes(2) = 9
+                CrcBytes(2) = 9
             Case 10
-                SomeBytes(2) = 10
+                CrcBytes(2) = 10
             Case 11
-                SomeBytes(2) = 11
+                CrcBytes(2) = 11
             Case 12
-                SomeBytes(2) = 12
+                CrcBytes(2) = 12
 
         End Select
         send_setting()
@@ -762,9 +762,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
 
-            SomeBytes(1) = 31
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = 31
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
 
             send_setting()
         End If
@@ -780,9 +780,9 @@ Partial Public Class Form1
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
 
-            SomeBytes(1) = 31
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = 31
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
 
             send_setting()
         End If
@@ -924,9 +924,9 @@ Partial Public Class Form1
             ' Same command 24 as the other backlight modes, with mode 0 for off.
             WBuff(2) = Chr(24)
 
-            SomeBytes(1) = 24
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = 24
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
 
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
@@ -997,9 +997,9 @@ Partial Public Class Form1
             ' controls are disabled first.
             WBuff(2) = Chr(71)
 
-            SomeBytes(1) = 71
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = 71
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
 
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
@@ -1017,8 +1017,8 @@ Partial Public Class Form1
             ' previous command left in it.
             WBuff(2) = Chr(32)
             WBuff(3) = Chr(0)
-            SomeBytes(1) = 32
-            SomeBytes(2) = 0
+            CrcBytes(1) = 32
+            CrcBytes(2) = 0
             send_setting()
         End If
     End Sub
@@ -1034,9 +1034,9 @@ Partial Public Class Form1
             ' Command 29 with 6, 0 selects AGC priority.
             WBuff(2) = Chr(29)
 
-            SomeBytes(1) = 29
-            SomeBytes(2) = 6
-            SomeBytes(3) = 0
+            CrcBytes(1) = 29
+            CrcBytes(2) = 6
+            CrcBytes(3) = 0
 
             WBuff(3) = Chr(6)
             WBuff(4) = Chr(0)

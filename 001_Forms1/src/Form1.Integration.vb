@@ -80,9 +80,9 @@ Partial Public Class Form1
         WBuff(2) = Chr(28)
         WBuff(3) = Chr(0)
         WBuff(4) = Chr(mode)
-        SomeBytes(1) = 28
-        SomeBytes(2) = 0
-        SomeBytes(3) = mode
+        CrcBytes(1) = 28
+        CrcBytes(2) = 0
+        CrcBytes(3) = mode
         send_setting()
     End Sub
 #End Region

@@ -12,162 +12,162 @@ Partial Public Class Form1
         'This sets up the Scripting.Dictionary object w/ the commands we want to be able to convert (SP2 to ASCII)
         'ONLY KEEP STUFF THAT IS CONVERABLE FROM SP2 TO ASCII! GET HEX CODES FROM STATUS LISTS FOR EACH CAMERA! Not all do the same HEX->Command
         'For by alpha sorting w/ NaO Composites
-        d = CreateObject("Scripting.Dictionary")
+        char_codes = CreateObject("Scripting.Dictionary")
         ' Keys are the single command characters and values their numeric codes, e.g. "A" gives
         ' 17. Add raises an error on a key already present, so each character may appear only
         ' once.
-        d.Add("0", 0) 'Outlines off
-        d.Add("1", 1) 'Outlines on
-        d.Add("2", 2) 'Outlines controlled by Cam Composite
-        d.Add("3", 3) 'Outlines controlled by ColorBars attached to NaO Cam Composite
-        d.Add("4", 4) 'Outline Color Blue
-        d.Add("5", 5) 'Outline Color Cyan
-        d.Add("6", 6) 'Outline Color Green
-        d.Add("7", 7) 'Outline Color Yellow
-        d.Add("8", 8) 'Outline Color Red
-        d.Add("9", 9) 'Outline Color Magenta
-        d.Add(":", 10) 'Outline Color Black
-        d.Add("<", 11) 'Outline Color White
-        d.Add(">", 12) 'Bypass ON
-        d.Add("-", 13) 'Bypass OFF
-        d.Add(".", 14) 'Bypass follows Cam Composite
-        d.Add(",", 15) 'Bypass follows Color Bars (ignored or fed to NaO Cam)
-        d.Add(" ", 16) 'Bypass follows Preview composite
-        d.Add("A", 17) 'Luma Fills the Keyhole
-        d.Add("B", 18) 'Luma is cropped to the Keyhole
-        d.Add("C", 19) 'Luma Does not have a Stencil
-        d.Add("D", 20) 'Luma uses Screen 1 for a Stencil
-        d.Add("E", 21) 'Luma uses Screen 2 for a Stencil
-        d.Add("F", 22) 'Chroma Fills the Keyhole
-        d.Add("G", 23) 'Chroma is cropped to the Keyhole
-        d.Add("H", 24) 'Chroma Does Not Have a stencil
-        d.Add("I", 25) 'Chroma uses Screen 1 for a Stencil
-        d.Add("J", 26) 'Chroma uses Screen 2 for a Stencil
-        d.Add("K", 27) 'Mask Invert Toggle
-        d.Add("L", 28) 'Mask Cycle
-        d.Add("M", 29) 'Mask Shape Cycle
-        d.Add("N", 30) 'Mask Alternate Invert
-        d.Add("O", 31) 'Unmasks Screen 1
-        d.Add("P", 32) 'Masks Screen 1
-        d.Add("Q", 33) 'Stencils Screen 1
-        d.Add("R", 34) 'Inverts Screen 1
-        d.Add("S", 35) 'Unmasks Screen 2
-        d.Add("T", 36) 'Masks Screen 2
-        d.Add("U", 37) 'Stencils Screen 2
-        d.Add("V", 38) 'Inverts Screen 2
-        d.Add("W", 39) 'Unmasks Screen 3
-        d.Add("X", 40) 'Masks Screen 3
-        d.Add("Y", 41) 'Stencils Screen 3
-        d.Add("Z", 42) 'Inverts Screen 3
-        d.Add("a", 81) 'CAM Composite On Screen 1
-        d.Add("b", 82) 'CAM Composite On Screen 2
-        d.Add("c", 83) 'CAM Composite On Screen 3
-        d.Add("d", 84) 'Color Bars On Screen 1
-        d.Add("e", 85) 'Color Bars On Screen 2
-        d.Add("f", 86) 'Color Bars On Screen 3
-        d.Add("g", 87) 'Preview Luma On Screen 1
-        d.Add("h", 88) 'Preview Luma On Screen 2
-        d.Add("i", 89) 'Preview Luma On Screen 3
-        d.Add("j", 90) 'Mask Box is Shown
-        d.Add("k", 91) 'Screen 1 Shown
-        d.Add("l", 92) 'Screen 2 Shown
-        d.Add("m", 93) 'Screen 3 Shown
-        d.Add("n", 94) 'Sharp off on Luma
-        d.Add("o", 95) 'Sharp off on Chroma over Luma
-        d.Add("p", 96) 'Sharp on Color only
-        d.Add("q", 97) 'Sharpen on Luma only
-        d.Add("r", 98) 'Sharpen on Chroma also
-        d.Add("s", 99) 'Screen 2 carries the luma
-        d.Add("t", 100) 'Screen 1 carries the luma
-        d.Add("u", 101) 'Screen 3 carries the luma
-        d.Add("v", 102) 'Screen 1 fills the keyhole
-        d.Add("w", 103) 'Screen 2 fills the keyhole
-        d.Add("x", 104) 'Screen 3 fills the keyhole
-        d.Add("y", 105) 'Draw w/ 1 point
-        d.Add("z", 106) 'Draw w/ 3 point
-        d.Add(";", 107) 'Regional Color Correction On
-        d.Add("/", 109) 'Don't use this one, its the end
+        char_codes.Add("0", 0) 'Outlines off
+        char_codes.Add("1", 1) 'Outlines on
+        char_codes.Add("2", 2) 'Outlines controlled by Cam Composite
+        char_codes.Add("3", 3) 'Outlines controlled by ColorBars attached to NaO Cam Composite
+        char_codes.Add("4", 4) 'Outline Color Blue
+        char_codes.Add("5", 5) 'Outline Color Cyan
+        char_codes.Add("6", 6) 'Outline Color Green
+        char_codes.Add("7", 7) 'Outline Color Yellow
+        char_codes.Add("8", 8) 'Outline Color Red
+        char_codes.Add("9", 9) 'Outline Color Magenta
+        char_codes.Add(":", 10) 'Outline Color Black
+        char_codes.Add("<", 11) 'Outline Color White
+        char_codes.Add(">", 12) 'Bypass ON
+        char_codes.Add("-", 13) 'Bypass OFF
+        char_codes.Add(".", 14) 'Bypass follows Cam Composite
+        char_codes.Add(",", 15) 'Bypass follows Color Bars (ignored or fed to NaO Cam)
+        char_codes.Add(" ", 16) 'Bypass follows Preview composite
+        char_codes.Add("A", 17) 'Luma Fills the Keyhole
+        char_codes.Add("B", 18) 'Luma is cropped to the Keyhole
+        char_codes.Add("C", 19) 'Luma Does not have a Stencil
+        char_codes.Add("D", 20) 'Luma uses Screen 1 for a Stencil
+        char_codes.Add("E", 21) 'Luma uses Screen 2 for a Stencil
+        char_codes.Add("F", 22) 'Chroma Fills the Keyhole
+        char_codes.Add("G", 23) 'Chroma is cropped to the Keyhole
+        char_codes.Add("H", 24) 'Chroma Does Not Have a stencil
+        char_codes.Add("I", 25) 'Chroma uses Screen 1 for a Stencil
+        char_codes.Add("J", 26) 'Chroma uses Screen 2 for a Stencil
+        char_codes.Add("K", 27) 'Mask Invert Toggle
+        char_codes.Add("L", 28) 'Mask Cycle
+        char_codes.Add("M", 29) 'Mask Shape Cycle
+        char_codes.Add("N", 30) 'Mask Alternate Invert
+        char_codes.Add("O", 31) 'Unmasks Screen 1
+        char_codes.Add("P", 32) 'Masks Screen 1
+        char_codes.Add("Q", 33) 'Stencils Screen 1
+        char_codes.Add("R", 34) 'Inverts Screen 1
+        char_codes.Add("S", 35) 'Unmasks Screen 2
+        char_codes.Add("T", 36) 'Masks Screen 2
+        char_codes.Add("U", 37) 'Stencils Screen 2
+        char_codes.Add("V", 38) 'Inverts Screen 2
+        char_codes.Add("W", 39) 'Unmasks Screen 3
+        char_codes.Add("X", 40) 'Masks Screen 3
+        char_codes.Add("Y", 41) 'Stencils Screen 3
+        char_codes.Add("Z", 42) 'Inverts Screen 3
+        char_codes.Add("a", 81) 'CAM Composite On Screen 1
+        char_codes.Add("b", 82) 'CAM Composite On Screen 2
+        char_codes.Add("c", 83) 'CAM Composite On Screen 3
+        char_codes.Add("d", 84) 'Color Bars On Screen 1
+        char_codes.Add("e", 85) 'Color Bars On Screen 2
+        char_codes.Add("f", 86) 'Color Bars On Screen 3
+        char_codes.Add("g", 87) 'Preview Luma On Screen 1
+        char_codes.Add("h", 88) 'Preview Luma On Screen 2
+        char_codes.Add("i", 89) 'Preview Luma On Screen 3
+        char_codes.Add("j", 90) 'Mask Box is Shown
+        char_codes.Add("k", 91) 'Screen 1 Shown
+        char_codes.Add("l", 92) 'Screen 2 Shown
+        char_codes.Add("m", 93) 'Screen 3 Shown
+        char_codes.Add("n", 94) 'Sharp off on Luma
+        char_codes.Add("o", 95) 'Sharp off on Chroma over Luma
+        char_codes.Add("p", 96) 'Sharp on Color only
+        char_codes.Add("q", 97) 'Sharpen on Luma only
+        char_codes.Add("r", 98) 'Sharpen on Chroma also
+        char_codes.Add("s", 99) 'Screen 2 carries the luma
+        char_codes.Add("t", 100) 'Screen 1 carries the luma
+        char_codes.Add("u", 101) 'Screen 3 carries the luma
+        char_codes.Add("v", 102) 'Screen 1 fills the keyhole
+        char_codes.Add("w", 103) 'Screen 2 fills the keyhole
+        char_codes.Add("x", 104) 'Screen 3 fills the keyhole
+        char_codes.Add("y", 105) 'Draw w/ 1 point
+        char_codes.Add("z", 106) 'Draw w/ 3 point
+        char_codes.Add(";", 107) 'Regional Color Correction On
+        char_codes.Add("/", 109) 'Don't use this one, its the end
 
 
         'This sets up the Scripting.Dictionary object w/ the commands we want to be able to convert from ASCII to SP2
         'ONLY KEEP STUFF THAT IS CONVERABLE FROM ASCII TO SP2! GET HEX CODES FROM STATUS LISTS FOR EACH CAMERA! NOT ALL do the same HEX->Command
         'By ASCII Command Results
-        d2 = CreateObject("Scripting.Dictionary")
+        code_chars = CreateObject("Scripting.Dictionary")
         ' Keys are the hex text of the numeric code and values the command character. Hex() gives
         ' uppercase text with no leading zero, e.g. Hex(10) = "A", so lookups must use that same
         ' format.
-        d2.Add("0", "0") 'Outlines off
-        d2.Add("1", "1") 'Outlines on
-        d2.Add("2", "2") 'Outlines controlled by Cam Composite
-        d2.Add("3", "3") 'Outlines controlled by ColorBars attached to NaO Cam Composite
-        d2.Add("4", "4") 'Outline Color Blue
-        d2.Add("5", "5") 'Outline Color Cyan
-        d2.Add("6", "6") 'Outline Color Green
-        d2.Add("7", "7") 'Outline Color Yellow
-        d2.Add("8", "8") 'Outline Color Red
-        d2.Add("9", "9") 'Outline Color Magenta
-        d2.Add("A", ":") 'Outline Color Black
-        d2.Add("B", "<") 'Outline Color White
-        d2.Add("C", ">") 'Bypass ON
-        d2.Add("D", "-") 'Bypass OFF
-        d2.Add("E", ".") 'Bypass follows Cam Composite
-        d2.Add("F", ",") 'Bypass follows Color Bars (ignored or fed to NaO Cam)
-        d2.Add("10", " ") 'Bypass follows Preview composite
-        d2.Add("11", "A") 'Luma Fills the Keyhole
-        d2.Add("12", "B") 'Luma is cropped to the Keyhole
-        d2.Add("13", "C") 'Luma Does not have a Stencil
-        d2.Add("14", "D") 'Luma uses Screen 1 for a Stencil
-        d2.Add("15", "E") 'Luma uses Screen 2 for a Stencil
-        d2.Add("16", "F") 'Chroma Fills the Keyhole
-        d2.Add("17", "G") 'Chroma is cropped to the Keyhole
-        d2.Add("18", "H") 'Chroma Does Not Have a stencil
-        d2.Add("19", "I") 'Chroma uses Screen 1 for a Stencil
-        ' "1A" is 26 in decimal, the same code that d gives for "J".
-        d2.Add("1A", "J") 'Chroma uses Screen 2 for a Stencil
-        d2.Add("1B", "K") 'Mask Invert Toggle
-        d2.Add("1C", "L") 'Mask Cycle
-        d2.Add("1D", "M") 'Mask Shape Cycle
-        d2.Add("1E", "N") 'Mask Alternate Invert
-        d2.Add("1F", "O") 'Unmasks Screen 1
-        d2.Add("20", "P") 'Masks Screen 1
-        d2.Add("21", "Q") 'Stencils Screen 1
-        d2.Add("22", "R") 'Inverts Screen 1
-        d2.Add("23", "S") 'Unmasks Screen 2
-        d2.Add("24", "T") 'Masks Screen 2
-        d2.Add("25", "U") 'Stencils Screen 2
-        d2.Add("26", "V") 'Inverts Screen 2
-        d2.Add("27", "W") 'Unmasks Screen 3
-        d2.Add("28", "X") 'Masks Screen 3
-        d2.Add("29", "Y") 'Stencils Screen 3
-        d2.Add("2A", "Z") 'Inverts Screen 3
-        d2.Add("51", "a") 'CAM Composite On Screen 1
-        d2.Add("52", "b") 'CAM Composite On Screen 2
-        d2.Add("53", "c") 'CAM Composite On Screen 3
-        d2.Add("54", "d") 'Color Bars On Screen 1
-        d2.Add("55", "e") 'Color Bars On Screen 2
-        d2.Add("56", "f") 'Color Bars On Screen 3
-        d2.Add("57", "g") 'Preview Luma On Screen 1
-        d2.Add("58", "h") 'Preview Luma On Screen 2
-        d2.Add("59", "i") 'Preview Luma On Screen 3
-        d2.Add("5A", "j") 'Mask Box is Shown
-        d2.Add("5B", "k") 'Screen 1 Shown
-        d2.Add("5C", "l") 'Screen 2 Shown
-        d2.Add("5D", "m") 'Screen 3 Shown
-        d2.Add("5E", "n") 'Sharp off on Luma
-        d2.Add("5F", "o") 'Sharp off on Chroma over Luma
-        d2.Add("60", "p") 'Sharp on Color only
-        d2.Add("61", "q") 'Sharpen on Luma only
-        d2.Add("62", "r") 'Sharpen on Chroma also
-        d2.Add("63", "s") 'Screen 2 carries the luma
-        d2.Add("64", "t") 'Screen 1 carries the luma
-        d2.Add("65", "u") 'Screen 3 carries the luma
-        d2.Add("66", "v") 'Screen 1 fills the keyhole
-        d2.Add("67", "w") 'Screen 2 fills the keyhole
-        d2.Add("68", "x") 'Screen 3 fills the keyhole
-        d2.Add("69", "y") 'Draw w/ 1 point
-        d2.Add("6A", "z") 'Draw w/ 3 point
-        d2.Add("6B", ";") 'Regional Color Correction On
-        d2.Add("6D", "/") 'Don't use this one, its the end
+        code_chars.Add("0", "0") 'Outlines off
+        code_chars.Add("1", "1") 'Outlines on
+        code_chars.Add("2", "2") 'Outlines controlled by Cam Composite
+        code_chars.Add("3", "3") 'Outlines controlled by ColorBars attached to NaO Cam Composite
+        code_chars.Add("4", "4") 'Outline Color Blue
+        code_chars.Add("5", "5") 'Outline Color Cyan
+        code_chars.Add("6", "6") 'Outline Color Green
+        code_chars.Add("7", "7") 'Outline Color Yellow
+        code_chars.Add("8", "8") 'Outline Color Red
+        code_chars.Add("9", "9") 'Outline Color Magenta
+        code_chars.Add("A", ":") 'Outline Color Black
+        code_chars.Add("B", "<") 'Outline Color White
+        code_chars.Add("C", ">") 'Bypass ON
+        code_chars.Add("D", "-") 'Bypass OFF
+        code_chars.Add("E", ".") 'Bypass follows Cam Composite
+        code_chars.Add("F", ",") 'Bypass follows Color Bars (ignored or fed to NaO Cam)
+        code_chars.Add("10", " ") 'Bypass follows Preview composite
+        code_chars.Add("11", "A") 'Luma Fills the Keyhole
+        code_chars.Add("12", "B") 'Luma is cropped to the Keyhole
+        code_chars.Add("13", "C") 'Luma Does not have a Stencil
+        code_chars.Add("14", "D") 'Luma uses Screen 1 for a Stencil
+        code_chars.Add("15", "E") 'Luma uses Screen 2 for a Stencil
+        code_chars.Add("16", "F") 'Chroma Fills the Keyhole
+        code_chars.Add("17", "G") 'Chroma is cropped to the Keyhole
+        code_chars.Add("18", "H") 'Chroma Does Not Have a stencil
+        code_chars.Add("19", "I") 'Chroma uses Screen 1 for a Stencil
+        ' "1A" is 26 in decimal, the same code that char_codes gives for "J".
+        code_chars.Add("1A", "J") 'Chroma uses Screen 2 for a Stencil
+        code_chars.Add("1B", "K") 'Mask Invert Toggle
+        code_chars.Add("1C", "L") 'Mask Cycle
+        code_chars.Add("1D", "M") 'Mask Shape Cycle
+        code_chars.Add("1E", "N") 'Mask Alternate Invert
+        code_chars.Add("1F", "O") 'Unmasks Screen 1
+        code_chars.Add("20", "P") 'Masks Screen 1
+        code_chars.Add("21", "Q") 'Stencils Screen 1
+        code_chars.Add("22", "R") 'Inverts Screen 1
+        code_chars.Add("23", "S") 'Unmasks Screen 2
+        code_chars.Add("24", "T") 'Masks Screen 2
+        code_chars.Add("25", "U") 'Stencils Screen 2
+        code_chars.Add("26", "V") 'Inverts Screen 2
+        code_chars.Add("27", "W") 'Unmasks Screen 3
+        code_chars.Add("28", "X") 'Masks Screen 3
+        code_chars.Add("29", "Y") 'Stencils Screen 3
+        code_chars.Add("2A", "Z") 'Inverts Screen 3
+        code_chars.Add("51", "a") 'CAM Composite On Screen 1
+        code_chars.Add("52", "b") 'CAM Composite On Screen 2
+        code_chars.Add("53", "c") 'CAM Composite On Screen 3
+        code_chars.Add("54", "d") 'Color Bars On Screen 1
+        code_chars.Add("55", "e") 'Color Bars On Screen 2
+        code_chars.Add("56", "f") 'Color Bars On Screen 3
+        code_chars.Add("57", "g") 'Preview Luma On Screen 1
+        code_chars.Add("58", "h") 'Preview Luma On Screen 2
+        code_chars.Add("59", "i") 'Preview Luma On Screen 3
+        code_chars.Add("5A", "j") 'Mask Box is Shown
+        code_chars.Add("5B", "k") 'Screen 1 Shown
+        code_chars.Add("5C", "l") 'Screen 2 Shown
+        code_chars.Add("5D", "m") 'Screen 3 Shown
+        code_chars.Add("5E", "n") 'Sharp off on Luma
+        code_chars.Add("5F", "o") 'Sharp off on Chroma over Luma
+        code_chars.Add("60", "p") 'Sharp on Color only
+        code_chars.Add("61", "q") 'Sharpen on Luma only
+        code_chars.Add("62", "r") 'Sharpen on Chroma also
+        code_chars.Add("63", "s") 'Screen 2 carries the luma
+        code_chars.Add("64", "t") 'Screen 1 carries the luma
+        code_chars.Add("65", "u") 'Screen 3 carries the luma
+        code_chars.Add("66", "v") 'Screen 1 fills the keyhole
+        code_chars.Add("67", "w") 'Screen 2 fills the keyhole
+        code_chars.Add("68", "x") 'Screen 3 fills the keyhole
+        code_chars.Add("69", "y") 'Draw w/ 1 point
+        code_chars.Add("6A", "z") 'Draw w/ 3 point
+        code_chars.Add("6B", ";") 'Regional Color Correction On
+        code_chars.Add("6D", "/") 'Don't use this one, its the end
 
         'This sets rxChar() (the array that holds the receiving actions) to the feedback from holding i for 12 senconds
         'I'm not sure why 12, it does seems a little over-redundent

@@ -19,10 +19,10 @@ Partial Public Class Form1
         ' all three are in place.
         If MaskC_Check.Checked Then
             WBuff(4) = Chr(1)
-            SomeBytes(3) = 1
+            CrcBytes(3) = 1
         Else
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
 
 
         End If
@@ -31,8 +31,8 @@ Partial Public Class Form1
         WBuff(2) = Chr(&H1D)
         WBuff(3) = Chr(&H2)  'Set Mask C again
         ' Must match WBuff(2) and WBuff(3) above, since both buffers describe the same command.
-        SomeBytes(1) = &H1D
-        SomeBytes(2) = &H2
+        CrcBytes(1) = &H1D
+        CrcBytes(2) = &H2
         Call send_setting()
     End Sub
 
@@ -40,10 +40,10 @@ Partial Public Class Form1
 
         If MaskD_Check.Checked Then
             WBuff(4) = Chr(1)
-            SomeBytes(3) = 1
+            CrcBytes(3) = 1
         Else
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
 
 
         End If
@@ -51,8 +51,8 @@ Partial Public Class Form1
         ' Mask number 3 here, against 2 in the handler above. The on/off encoding and command code
         ' are the same.
         WBuff(3) = Chr(&H3)  'Set Mask D again
-        SomeBytes(1) = &H1D
-        SomeBytes(2) = &H3
+        CrcBytes(1) = &H1D
+        CrcBytes(2) = &H3
         Call send_setting()
     End Sub
 
@@ -73,10 +73,10 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
             ' The value byte must stay in step with WBuff(4), so both buffers send corner 0.
-            SomeBytes(3) = &H0
+            CrcBytes(3) = &H0
 
             Call send_setting()
 
@@ -92,10 +92,10 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
             ' Corner value 1, matching WBuff(4) above.
-            SomeBytes(3) = &H1
+            CrcBytes(3) = &H1
 
             Call send_setting()
 
@@ -112,10 +112,10 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(2)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
             ' Corner value 2, matching WBuff(4) above.
-            SomeBytes(3) = &H2
+            CrcBytes(3) = &H2
 
             Call send_setting()
 
@@ -132,10 +132,10 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(3)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
             ' Corner value 3, matching WBuff(4) above.
-            SomeBytes(3) = &H3
+            CrcBytes(3) = &H3
 
             Call send_setting()
 
@@ -740,11 +740,11 @@ Partial Public Class Form1
         blcrow5 = BLCVal(4, 0) + BLCVal(4, 1) + BLCVal(4, 2) + BLCVal(4, 3) + BLCVal(4, 4) + BLCVal(4, 5) + BLCVal(4, 6) + BLCVal(4, 7)
         blcrow6 = BLCVal(5, 0) + BLCVal(5, 1) + BLCVal(5, 2) + BLCVal(5, 3) + BLCVal(5, 4) + BLCVal(5, 5) + BLCVal(5, 6) + BLCVal(5, 7)
 
-        ' WBuff carries the same command as SomeBytes, shifted one index higher. Here the command
-        ' sits at WBuff(2) / SomeBytes(1), and the six rows fill WBuff(3..8) / SomeBytes(2..7).
+        ' WBuff carries the same command as CrcBytes, shifted one index higher. Here the command
+        ' sits at WBuff(2) / CrcBytes(1), and the six rows fill WBuff(3..8) / CrcBytes(2..7).
         WBuff(2) = Chr(&H19)
         ' Chr maps values 128 to 255 through the system ANSI code page, so the character in WBuff
-        ' can differ from the byte in SomeBytes.
+        ' can differ from the byte in CrcBytes.
         WBuff(3) = Chr(blcrow1)
         WBuff(4) = Chr(blcrow2)
         WBuff(5) = Chr(blcrow3)
@@ -752,15 +752,15 @@ Partial Public Class Form1
         WBuff(7) = Chr(blcrow5)
         WBuff(8) = Chr(blcrow6)
 
-        SomeBytes(1) = &H19
+        CrcBytes(1) = &H19
         ' CType from Object to Byte throws OverflowException if a row sum is above 255 or below 0,
         ' so the cell values above must stay within one weight each.
-        SomeBytes(2) = CType(blcrow1, Byte)
-        SomeBytes(3) = CType(blcrow2, Byte)
-        SomeBytes(4) = CType(blcrow3, Byte)
-        SomeBytes(5) = CType(blcrow4, Byte)
-        SomeBytes(6) = CType(blcrow5, Byte)
-        SomeBytes(7) = CType(blcrow6, Byte)
+        CrcBytes(2) = CType(blcrow1, Byte)
+        CrcBytes(3) = CType(blcrow2, Byte)
+        CrcBytes(4) = CType(blcrow3, Byte)
+        CrcBytes(5) = CType(blcrow4, Byte)
+        CrcBytes(6) = CType(blcrow5, Byte)
+        CrcBytes(7) = CType(blcrow6, Byte)
 
         Call send_setting()
 

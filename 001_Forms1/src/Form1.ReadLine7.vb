@@ -14,13 +14,13 @@ Partial Public Class Form1
         WBuff(2) = "E"c
         WBuff(3) = Chr(6)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H6
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H6
         WBuff(0) = Chr(2)
         WBuff(16) = Chr(3)
 
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         ' calc_crc runs after the payload bytes and markers are set and before the frame is
         ' joined, so anything it writes into the buffers goes out.
@@ -38,7 +38,7 @@ Partial Public Class Form1
         Next j
 
         For j = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next j
 
     End Sub

@@ -386,14 +386,14 @@ Partial Public Class Form1
         ' CheckedChanged fires on both the radio being cleared and the one being set. This guard
         ' makes only the newly checked radio send, so one switch produces one command.
         If text2_off_radio.Checked = True Then
-            ' The command is held twice: WBuff(2..4) as characters and SomeBytes(1..3) as bytes.
+            ' The command is held twice: WBuff(2..4) as characters and CrcBytes(1..3) as bytes.
             ' Both must be set to matching values before send_setting runs.
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H0)
             WBuff(4) = Chr(&H0)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H0
-            SomeBytes(3) = &H0
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H0
+            CrcBytes(3) = &H0
 
             send_setting()
         End If
@@ -417,9 +417,9 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(&H0)
             WBuff(4) = Chr(&H1)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H0
-            SomeBytes(3) = &H1
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H0
+            CrcBytes(3) = &H1
             send_setting()
         End If
     End Sub
@@ -497,15 +497,15 @@ Partial Public Class Form1
         wtec_on()
     End Sub
     Sub wtec_on()
-        ' SomeBytes(2..3) and WBuff(3..4) are set to matching values, 0 and 1, before send_setting
+        ' CrcBytes(2..3) and WBuff(3..4) are set to matching values, 0 and 1, before send_setting
         ' runs.
         If TEC_ON_radio.Checked = True Then
-            ' "G"c is character code &H47, so WBuff(2) and SomeBytes(1) carry the same command
+            ' "G"c is character code &H47, so WBuff(2) and CrcBytes(1) carry the same command
             ' byte.
             WBuff(2) = "G"c
-            SomeBytes(1) = &H47
-            SomeBytes(2) = &H0
-            SomeBytes(3) = &H1
+            CrcBytes(1) = &H47
+            CrcBytes(2) = &H0
+            CrcBytes(3) = &H1
             WBuff(3) = Chr(&H0)
             WBuff(4) = Chr(&H1)
             send_setting()

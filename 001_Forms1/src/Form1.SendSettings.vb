@@ -96,23 +96,23 @@ Partial Public Class Form1
     Public Sub wcolor_bar()
         If ColorBar_check.Checked = True Then
             WBuff(4) = Chr(1)
-            SomeBytes(3) = 1
+            CrcBytes(3) = 1
         Else
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
         End If
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(23)
-        SomeBytes(1) = 29
-        SomeBytes(2) = 23
+        CrcBytes(1) = 29
+        CrcBytes(2) = 23
         send_setting()
     End Sub
     ''' <summary>
-    ''' Frames and sends whatever the caller left in WBuff and SomeBytes, then clears both.
-    ''' SomeBytes(k) always mirrors WBuff(k + 1), and only SomeBytes feeds the checksum, so a writer
+    ''' Frames and sends whatever the caller left in WBuff and CrcBytes, then clears both.
+    ''' CrcBytes(k) always mirrors WBuff(k + 1), and only CrcBytes feeds the checksum, so a writer
     ''' that sets one array and not the other sends a frame whose checksum does not match its
     ''' content. Example with colour bars on: WBuff = 2, 33, 29, 23, 1, twelve zeros, 3, CRC high,
-    ''' CRC low; SomeBytes = 33, 29, 23, 1, zeros, 3.
+    ''' CRC low; CrcBytes = 33, 29, 23, 1, zeros, 3.
     ''' </summary>
     Public Sub send_setting()
 
@@ -130,8 +130,8 @@ Partial Public Class Form1
                     WBuff(0) = Chr(2)
                     ' For a numeric array element, Nothing is 0, so an unset address byte becomes
                     ' 33 in both arrays.
-                    If SomeBytes(0) = Nothing Then
-                        SomeBytes(0) = 33
+                    If CrcBytes(0) = Nothing Then
+                        CrcBytes(0) = 33
                     End If
                     If WBuff(1) = Chr(0) Then
                         WBuff(1) = Chr(33)
@@ -139,7 +139,7 @@ Partial Public Class Form1
                     ' The end marker is set in both arrays before calc_crc, so the checksum covers
                     ' the bytes from the address through the end marker.
                     WBuff(16) = Chr(3)
-                    SomeBytes(15) = 3
+                    CrcBytes(15) = 3
                     calc_crc()
                     WTotalBuff = WBuff(0) & WBuff(1) & WBuff(2) & WBuff(3) & WBuff(4) & WBuff(5) & WBuff(6) & WBuff(7) & WBuff(8) & WBuff(9) & WBuff(10) & WBuff(11) & WBuff(12) & WBuff(13) & WBuff(14) & WBuff(15) & WBuff(16) & WBuff(17) & WBuff(18)
                     ' WriteLine sends the port's NewLine after the 19 frame characters.
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 WBuff(i) = Chr(0)
             Next
             For i = 0 To 15
-                SomeBytes(i) = 0
+                CrcBytes(i) = 0
             Next
         End If
 
@@ -170,38 +170,38 @@ Partial Public Class Form1
         ' Command 34 carries its value in WBuff(3), the sub-item position, and leaves WBuff(4) at
         ' zero.
         WBuff(2) = Chr(34)
-        SomeBytes(1) = 34
+        CrcBytes(1) = 34
         ' Only 0 to 8 are matched. Any other value leaves the byte at whatever the last
         ' send_setting left, normally zero, and the frame is still sent.
         Select Case Me.BLC_Peak_numeric.Value
 
             Case 0
                 WBuff(3) = Chr(0)
-                SomeBytes(2) = 0
+                CrcBytes(2) = 0
             Case 1
                 WBuff(3) = Chr(1)
-                SomeBytes(2) = 1
+                CrcBytes(2) = 1
             Case 2
                 WBuff(3) = Chr(2)
-                SomeBytes(2) = 2
+                CrcBytes(2) = 2
             Case 3
                 WBuff(3) = Chr(3)
-                SomeBytes(2) = 3
+                CrcBytes(2) = 3
             Case 4
                 WBuff(3) = Chr(4)
-                SomeBytes(2) = 4
+                CrcBytes(2) = 4
             Case 5
                 WBuff(3) = Chr(5)
-                SomeBytes(2) = 5
+                CrcBytes(2) = 5
             Case 6
                 WBuff(3) = Chr(6)
-                SomeBytes(2) = 6
+                CrcBytes(2) = 6
             Case 7
                 WBuff(3) = Chr(7)
-                SomeBytes(2) = 7
+                CrcBytes(2) = 7
             Case 8
                 WBuff(3) = Chr(8)
-                SomeBytes(2) = 8
+                CrcBytes(2) = 8
         End Select
         send_setting()
 
@@ -213,39 +213,39 @@ Partial Public Class Form1
     Public Sub wagc_on_numeric()
         WBuff(2) = Chr(26)
         WBuff(3) = Chr(1)
-        SomeBytes(1) = 26
-        SomeBytes(2) = 1
+        CrcBytes(1) = 26
+        CrcBytes(2) = 1
         ' Values outside 0 to 8 match no case, so the value byte stays zero and the frame is still
         ' sent. The same holds for the other numeric writers with fixed case ranges.
         Select Case Me.AGC_ON_numeric.Value
 
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
         End Select
         send_setting()
 
@@ -258,37 +258,37 @@ Partial Public Class Form1
     Public Sub wagc_manual_numeric()
         WBuff(2) = Chr(26)
         WBuff(3) = Chr(2)
-        SomeBytes(1) = 26
-        SomeBytes(2) = 2
+        CrcBytes(1) = 26
+        CrcBytes(2) = 2
         Select Case Me.AGC_Manual_numeric.Value
 
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
         End Select
         send_setting()
 
@@ -301,37 +301,37 @@ Partial Public Class Form1
     Public Sub wwb_r()
         WBuff(2) = Chr(27)
         WBuff(3) = Chr(2)
-        SomeBytes(1) = 27
-        SomeBytes(2) = 2
+        CrcBytes(1) = 27
+        CrcBytes(2) = 2
         Select Case Me.WB_R_numeric.Value
 
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
         End Select
         send_setting()
 
@@ -344,37 +344,37 @@ Partial Public Class Form1
     Public Sub wwb_b()
         WBuff(2) = Chr(27)
         WBuff(3) = Chr(3)
-        SomeBytes(1) = 27
-        SomeBytes(2) = 3
+        CrcBytes(1) = 27
+        CrcBytes(2) = 3
         Select Case Me.WB_Blue_numeric.Value
 
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
         End Select
         send_setting()
 
@@ -386,19 +386,19 @@ Partial Public Class Form1
     Public Sub wint_combo()
         WBuff(2) = Chr(28)
         WBuff(3) = Chr(0)
-        SomeBytes(1) = 28
-        SomeBytes(2) = 0
+        CrcBytes(1) = 28
+        CrcBytes(2) = 0
         ' Indices 0, 1 and 2 all put 0 in the value byte.
         Select Case Me.int_combo.SelectedIndex
             Case 0
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 2
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
         End Select
         send_setting()
 
@@ -411,9 +411,9 @@ Partial Public Class Form1
     Public Sub wpositive()
         If Pos_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 4
-            SomeBytes(3) = 0
+            CrcBytes(1) = 29
+            CrcBytes(2) = 4
+            CrcBytes(3) = 0
             WBuff(3) = Chr(4)
             WBuff(4) = Chr(0)
             send_setting()
@@ -427,9 +427,9 @@ Partial Public Class Form1
     Public Sub wnegative()
         If Neg_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 4
-            SomeBytes(3) = 1
+            CrcBytes(1) = 29
+            CrcBytes(2) = 4
+            CrcBytes(3) = 1
             WBuff(3) = Chr(4)
             WBuff(4) = Chr(1)
             send_setting()
@@ -438,7 +438,7 @@ Partial Public Class Form1
 
 #End Region
     ''' <summary>
-    ''' Computes a 16-bit checksum over all 16 bytes of SomeBytes and stores it high byte first in
+    ''' Computes a 16-bit checksum over all 16 bytes of CrcBytes and stores it high byte first in
     ''' WBuff(17) and WBuff(18).
     ''' </summary>
     Public Sub calc_crc()
@@ -448,7 +448,7 @@ Partial Public Class Form1
 
         crc_object.InitCustom(1, 16, &H8005UI, True, True, 0UI, 0UI)
 
-        Dim ms As New System.IO.MemoryStream(SomeBytes) 'Creates data stream
+        Dim ms As New System.IO.MemoryStream(CrcBytes) 'Creates data stream
         Dim br As New System.IO.BinaryReader(ms) 'Reads stream data
         Dim crc_value As UInt32 = crc_object.GetStreamCrc(br) 'Returns CRC value from stream (BinaryReader)
 
@@ -469,15 +469,15 @@ Partial Public Class Form1
     Public Sub wgamma()
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(20)
-        SomeBytes(1) = 29
-        SomeBytes(2) = 20
+        CrcBytes(1) = 29
+        CrcBytes(2) = 20
         Select Case Me.Gamma_Combo.SelectedIndex
             Case 0
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1) 'mode
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
         End Select
         send_setting()
 
@@ -492,8 +492,8 @@ Partial Public Class Form1
     Public Sub wzoom_numeric()
         WBuff(2) = Chr(31)
         WBuff(3) = Chr(1)
-        SomeBytes(1) = 31
-        SomeBytes(2) = 1
+        CrcBytes(1) = 31
+        CrcBytes(2) = 1
 
 
         ' Each step maps to step * 16. For example, 3 sends 48 and 8 sends 128. Values outside 0
@@ -502,31 +502,31 @@ Partial Public Class Form1
 
             Case 0
                 WBuff(5) = Chr(0)
-                SomeBytes(4) = 0
+                CrcBytes(4) = 0
             Case 1
                 WBuff(5) = Chr(16)
-                SomeBytes(4) = 16
+                CrcBytes(4) = 16
             Case 2
                 WBuff(5) = Chr(32)
-                SomeBytes(4) = 32
+                CrcBytes(4) = 32
             Case 3
                 WBuff(5) = Chr(48)
-                SomeBytes(4) = 48
+                CrcBytes(4) = 48
             Case 4
                 WBuff(5) = Chr(64)
-                SomeBytes(4) = 64
+                CrcBytes(4) = 64
             Case 5
                 WBuff(5) = Chr(80)
-                SomeBytes(4) = 80
+                CrcBytes(4) = 80
             Case 6
                 WBuff(5) = Chr(96)
-                SomeBytes(4) = 96
+                CrcBytes(4) = 96
             Case 7
                 WBuff(5) = Chr(112)
-                SomeBytes(4) = 112
+                CrcBytes(4) = 112
             Case 8
                 WBuff(5) = Chr(128)
-                SomeBytes(4) = 128
+                CrcBytes(4) = 128
         End Select
         send_setting()
 
@@ -536,8 +536,8 @@ Partial Public Class Form1
 
     End Sub
     Public Sub whighlight()
-        SomeBytes(1) = 29
-        SomeBytes(2) = 22
+        CrcBytes(1) = 29
+        CrcBytes(2) = 22
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(22)
         ' Highlight accepts 0 to 18, a wider range than the other numerics in this file.
@@ -545,61 +545,61 @@ Partial Public Class Form1
 
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
             Case 9
                 WBuff(4) = Chr(9)
-                SomeBytes(3) = 9
+                CrcBytes(3) = 9
             Case 10
                 WBuff(4) = Chr(10)
-                SomeBytes(3) = 10
+                CrcBytes(3) = 10
             Case 11
                 WBuff(4) = Chr(11)
-                SomeBytes(3) = 11
+                CrcBytes(3) = 11
             Case 12
                 WBuff(4) = Chr(12)
-                SomeBytes(3) = 12
+                CrcBytes(3) = 12
             Case 13
                 WBuff(4) = Chr(13)
-                SomeBytes(3) = 13
+                CrcBytes(3) = 13
             Case 14
                 WBuff(4) = Chr(14)
-                SomeBytes(3) = 14
+                CrcBytes(3) = 14
             Case 15
                 WBuff(4) = Chr(15)
-                SomeBytes(3) = 15
+                CrcBytes(3) = 15
             Case 16
                 WBuff(4) = Chr(16)
-                SomeBytes(3) = 16
+                CrcBytes(3) = 16
             Case 17
                 WBuff(4) = Chr(17)
-                SomeBytes(3) = 17
+                CrcBytes(3) = 17
             Case 18
                 WBuff(4) = Chr(18)
-                SomeBytes(3) = 18
+                CrcBytes(3) = 18
         End Select
         send_setting()
 
@@ -615,9 +615,9 @@ Partial Public Class Form1
             WBuff(2) = Chr(29)
             WBuff(3) = Chr(8)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 8
-            SomeBytes(3) = 0
+            CrcBytes(1) = 29
+            CrcBytes(2) = 8
+            CrcBytes(3) = 0
             send_setting()
 
         End If
@@ -631,9 +631,9 @@ Partial Public Class Form1
             WBuff(2) = Chr(29)
             WBuff(3) = Chr(8)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 8
-            SomeBytes(3) = 1
+            CrcBytes(1) = 29
+            CrcBytes(2) = 8
+            CrcBytes(3) = 1
             send_setting()
         End If
 
@@ -644,16 +644,16 @@ Partial Public Class Form1
     Public Sub wfreeze_combo()
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(9)
-        SomeBytes(1) = 29
-        SomeBytes(2) = 9
+        CrcBytes(1) = 29
+        CrcBytes(2) = 9
 
         Select Case Me.freeze_combo.SelectedIndex
             Case 0
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1) 'mode
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
 
         End Select
         send_setting()
@@ -671,18 +671,18 @@ Partial Public Class Form1
         ' time mode.
         WBuff(2) = Chr(71)
         WBuff(3) = Chr(3)
-        SomeBytes(1) = 71
-        SomeBytes(2) = 3
+        CrcBytes(1) = 71
+        CrcBytes(2) = 3
         Select Case Me.Tec_Time_combo.SelectedIndex
             Case 0
                 WBuff(4) = Chr(0) 'mode
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1) 'mode
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2) 'mode
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
         End Select
         send_setting()
 
@@ -695,36 +695,36 @@ Partial Public Class Form1
     Public Sub wtec_level()
         WBuff(2) = Chr(71)
         WBuff(3) = Chr(2)
-        SomeBytes(1) = 71
-        SomeBytes(2) = 2
+        CrcBytes(1) = 71
+        CrcBytes(2) = 2
         Select Case Me.TEC_Level_Numeric.Value
             Case 0
                 WBuff(4) = Chr(0)
-                SomeBytes(3) = 0
+                CrcBytes(3) = 0
             Case 1
                 WBuff(4) = Chr(1)
-                SomeBytes(3) = 1
+                CrcBytes(3) = 1
             Case 2
                 WBuff(4) = Chr(2)
-                SomeBytes(3) = 2
+                CrcBytes(3) = 2
             Case 3
                 WBuff(4) = Chr(3)
-                SomeBytes(3) = 3
+                CrcBytes(3) = 3
             Case 4
                 WBuff(4) = Chr(4)
-                SomeBytes(3) = 4
+                CrcBytes(3) = 4
             Case 5
                 WBuff(4) = Chr(5)
-                SomeBytes(3) = 5
+                CrcBytes(3) = 5
             Case 6
                 WBuff(4) = Chr(6)
-                SomeBytes(3) = 6
+                CrcBytes(3) = 6
             Case 7
                 WBuff(4) = Chr(7)
-                SomeBytes(3) = 7
+                CrcBytes(3) = 7
             Case 8
                 WBuff(4) = Chr(8)
-                SomeBytes(3) = 8
+                CrcBytes(3) = 8
         End Select
         send_setting()
     End Sub
@@ -736,9 +736,9 @@ Partial Public Class Form1
     Public Sub whrev_on()
         If HREV_ON_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 5
-            SomeBytes(3) = 1
+            CrcBytes(1) = 29
+            CrcBytes(2) = 5
+            CrcBytes(3) = 1
             WBuff(3) = Chr(5)
             WBuff(4) = Chr(1)
             send_setting()
@@ -753,9 +753,9 @@ Partial Public Class Form1
     Public Sub whrev_off()
         If HREV_OFF_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 5
-            SomeBytes(3) = 0
+            CrcBytes(1) = 29
+            CrcBytes(2) = 5
+            CrcBytes(3) = 0
             WBuff(3) = Chr(5)
             WBuff(4) = Chr(0)
             send_setting()
@@ -769,9 +769,9 @@ Partial Public Class Form1
     Public Sub wvrev_on()
         If VREV_ON_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 7
-            SomeBytes(3) = 1
+            CrcBytes(1) = 29
+            CrcBytes(2) = 7
+            CrcBytes(3) = 1
             WBuff(3) = Chr(7)
             WBuff(4) = Chr(1)
             send_setting()
@@ -784,9 +784,9 @@ Partial Public Class Form1
     Public Sub wvrev_off()
         If VREV_OFF_radio.Checked Then
             WBuff(2) = Chr(29)
-            SomeBytes(1) = 29
-            SomeBytes(2) = 7
-            SomeBytes(3) = 0
+            CrcBytes(1) = 29
+            CrcBytes(2) = 7
+            CrcBytes(3) = 0
             WBuff(3) = Chr(7)
             WBuff(4) = Chr(0)
             send_setting()
@@ -798,15 +798,15 @@ Partial Public Class Form1
         ' frames directly rather than through a separate writer method.
         If MaskA_check.Checked Then
             WBuff(4) = Chr(1)
-            SomeBytes(3) = 1
+            CrcBytes(3) = 1
         Else
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
         End If
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(0)
-        SomeBytes(1) = 29
-        SomeBytes(2) = 0
+        CrcBytes(1) = 29
+        CrcBytes(2) = 0
         send_setting()
 
     End Sub
@@ -814,15 +814,15 @@ Partial Public Class Form1
     Private Sub MaskB_Check_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaskB_Check.CheckedChanged
         If MaskB_Check.Checked Then
             WBuff(4) = Chr(1)
-            SomeBytes(3) = 1
+            CrcBytes(3) = 1
         Else
             WBuff(4) = Chr(0)
-            SomeBytes(3) = 0
+            CrcBytes(3) = 0
         End If
         WBuff(2) = Chr(29)
         WBuff(3) = Chr(1)
-        SomeBytes(1) = 29
-        SomeBytes(2) = 1
+        CrcBytes(1) = 29
+        CrcBytes(2) = 1
         send_setting()
     End Sub
 

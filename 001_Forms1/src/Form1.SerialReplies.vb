@@ -266,23 +266,23 @@ Partial Public Class Form1
     ''' <summary>
     ''' Requests settings page 0 and marks the reply to be parsed as set_num 1. Every ReadLineN
     ''' sends page N-1 and sets set_num N, so ReadLine4 sends Chr(3) and its reply fills the
-    ''' exposure, BLC and mask fields. WBuff needs at least 19 elements and SomeBytes at least 16.
+    ''' exposure, BLC and mask fields. WBuff needs at least 19 elements and CrcBytes at least 16.
     ''' </summary>
     Sub ReadLine1()
         WBuff(1) = "1"
         WBuff(2) = "E"
         ' The page index goes out as a raw character code, not as an ASCII digit.
         WBuff(3) = Chr(0)
-        ' SomeBytes holds the same frame without the leading STX, so SomeBytes(k) matches WBuff(k
-        ' + 1). For example, ETX is WBuff(16) and SomeBytes(15).
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H0
+        ' CrcBytes holds the same frame without the leading STX, so CrcBytes(k) matches WBuff(k
+        ' + 1). For example, ETX is WBuff(16) and CrcBytes(15).
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H0
         ' Frame start 0x02 and end 0x03 sit at fixed positions 0 and 16, and the positions between
         ' the page byte and ETX stay as left by the previous reset.
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         ' Must run after both buffers are filled and before WTotalBuff is joined, so anything it
         ' writes into WBuff is part of the sent frame.
@@ -302,7 +302,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
     ''' <summary>
@@ -314,13 +314,13 @@ Partial Public Class Form1
         WBuff(2) = "E"
         WBuff(3) = Chr(1)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H1
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H1
 
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         calc_crc()
 
@@ -333,7 +333,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
     ''' <summary>
@@ -345,13 +345,13 @@ Partial Public Class Form1
         WBuff(2) = "E"
         WBuff(3) = Chr(2)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H2
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H2
 
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         calc_crc()
 
@@ -364,7 +364,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
     ''' <summary>
@@ -376,13 +376,13 @@ Partial Public Class Form1
         WBuff(2) = "E"
         WBuff(3) = Chr(3)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H3
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H3
 
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         calc_crc()
 
@@ -395,7 +395,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
     ''' <summary>
@@ -407,13 +407,13 @@ Partial Public Class Form1
         WBuff(2) = "E"
         WBuff(3) = Chr(4)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H4
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H4
 
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         calc_crc()
 
@@ -426,7 +426,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
     ''' <summary>
@@ -437,13 +437,13 @@ Partial Public Class Form1
         WBuff(2) = "E"
         WBuff(3) = Chr(5)
 
-        SomeBytes(0) = &H31
-        SomeBytes(1) = &H45
-        SomeBytes(2) = &H5
+        CrcBytes(0) = &H31
+        CrcBytes(1) = &H45
+        CrcBytes(2) = &H5
 
         WBuff(0) = Chr(&H2)
         WBuff(16) = Chr(&H3)
-        SomeBytes(15) = &H3
+        CrcBytes(15) = &H3
 
         calc_crc()
 
@@ -456,7 +456,7 @@ Partial Public Class Form1
         Next
 
         For j As Int32 = 0 To 15
-            SomeBytes(j) = &H0
+            CrcBytes(j) = &H0
         Next
     End Sub
 

@@ -16,11 +16,11 @@ Partial Public Class Form1
         reading_config = 1
         ' Cleared first so the characters of this reply are not appended to an earlier one.
         rxText = ""
-        ' Up to 12 received characters are mapped through d2. A character with no entry in d2 is
-        ' skipped, so the text can be shorter than 12 or empty.
+        ' Up to 12 received characters are mapped through code_chars. A character with no entry in
+        ' code_chars is skipped, so the text can be shorter than 12 or empty.
         For i = 1 To 12
-            If d2.Exists(rxChar(i)) Then
-                rxText = rxText & d2.item(rxChar(i))
+            If code_chars.Exists(rxChar(i)) Then
+                rxText = rxText & code_chars.item(rxChar(i))
             End If
         Next
         Text2_in.Text = rxText

@@ -17,7 +17,7 @@ Partial Public Class Form1
     Dim tecrow4 As Object
     Dim tecrow5 As Object
     Dim tecrow6 As Object
-    Dim d As Object
+    Dim char_codes As Object
 
     Sub settec_rows()
         ' Each row adds the eight TECVal cells of one zone row into a single value. Because it
@@ -30,8 +30,8 @@ Partial Public Class Form1
         tecrow5 = TECVal(4, 0) + TECVal(4, 1) + TECVal(4, 2) + TECVal(4, 3) + TECVal(4, 4) + TECVal(4, 5) + TECVal(4, 6) + TECVal(4, 7)
         tecrow6 = TECVal(5, 0) + TECVal(5, 1) + TECVal(5, 2) + TECVal(5, 3) + TECVal(5, 4) + TECVal(5, 5) + TECVal(5, 6) + TECVal(5, 7)
 
-        ' WBuff and SomeBytes are filled in step, with WBuff one index ahead: WBuff(2) pairs with
-        ' SomeBytes(1). The command byte 72 equals Asc("H"). Positions not written here keep
+        ' WBuff and CrcBytes are filled in step, with WBuff one index ahead: WBuff(2) pairs with
+        ' CrcBytes(1). The command byte 72 equals Asc("H"). Positions not written here keep
         ' whatever the previous command left.
         WBuff(2) = "H"c
         WBuff(3) = Chr(tecrow1)
@@ -43,13 +43,13 @@ Partial Public Class Form1
 
         ' Assigning an Object to a Byte converts it at run time, so a non-numeric row value fails
         ' here rather than being sent.
-        SomeBytes(1) = 72
-        SomeBytes(2) = tecrow1
-        SomeBytes(3) = tecrow2
-        SomeBytes(4) = tecrow3
-        SomeBytes(5) = tecrow4
-        SomeBytes(6) = tecrow5
-        SomeBytes(7) = tecrow6
+        CrcBytes(1) = 72
+        CrcBytes(2) = tecrow1
+        CrcBytes(3) = tecrow2
+        CrcBytes(4) = tecrow3
+        CrcBytes(5) = tecrow4
+        CrcBytes(6) = tecrow5
+        CrcBytes(7) = tecrow6
 
         send_setting()
     End Sub
@@ -183,35 +183,35 @@ Partial Public Class Form1
             LoadLBL.Refresh()
 
             ' Each short command rewrites only the first three positions. The six-byte commands
-            ' further down overwrite WBuff(5..7) and SomeBytes(4..6), and those values stay there
+            ' further down overwrite WBuff(5..7) and CrcBytes(4..6), and those values stay there
             ' for any later short command.
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H1)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H1
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H1
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H2)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H2
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H2
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 0
             send_setting()
 
             WBuff(2) = Chr(&H1D)
@@ -220,12 +220,12 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H1)
             WBuff(6) = Chr(&H6E)
             WBuff(7) = Chr(&H80)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H10
-            SomeBytes(3) = &H6B
-            SomeBytes(4) = &H1
-            SomeBytes(5) = &H6E
-            SomeBytes(6) = &H80
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H10
+            CrcBytes(3) = &H6B
+            CrcBytes(4) = &H1
+            CrcBytes(5) = &H6E
+            CrcBytes(6) = &H80
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H11)
@@ -233,26 +233,26 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H3C)
             WBuff(6) = Chr(&HC4)
             WBuff(7) = Chr(&H3F)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H11
-            SomeBytes(3) = &HE
-            SomeBytes(4) = &H3C
-            SomeBytes(5) = &HC4
-            SomeBytes(6) = &H3F
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H11
+            CrcBytes(3) = &HE
+            CrcBytes(4) = &H3C
+            CrcBytes(5) = &HC4
+            CrcBytes(6) = &H3F
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(1)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 1
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 1
+            CrcBytes(3) = 1
             send_setting()
             LoadLBL.Text = "Camera"
             LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
@@ -264,16 +264,16 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H1)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H1
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H1
+            CrcBytes(3) = 0
             send_setting()
 
         End If
@@ -295,30 +295,30 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 0
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 0
+            CrcBytes(3) = 1
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(1)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 1
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 1
+            CrcBytes(3) = 1
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(2)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 2
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 2
+            CrcBytes(3) = 1
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(3)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 3
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 3
+            CrcBytes(3) = 1
             send_setting()
 
             WBuff(2) = Chr(&H1D)
@@ -327,12 +327,12 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H37)
             WBuff(6) = Chr(&HC4)
             WBuff(7) = Chr(&H3A)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H10
-            SomeBytes(3) = &HE
-            SomeBytes(4) = &H37
-            SomeBytes(5) = &HC4
-            SomeBytes(6) = &H3A
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H10
+            CrcBytes(3) = &HE
+            CrcBytes(4) = &H37
+            CrcBytes(5) = &HC4
+            CrcBytes(6) = &H3A
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H11)
@@ -340,12 +340,12 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H41)
             WBuff(6) = Chr(&HC4)
             WBuff(7) = Chr(&H44)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H11
-            SomeBytes(3) = &HE
-            SomeBytes(4) = &H41
-            SomeBytes(5) = &HC4
-            SomeBytes(6) = &H44
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H11
+            CrcBytes(3) = &HE
+            CrcBytes(4) = &H41
+            CrcBytes(5) = &HC4
+            CrcBytes(6) = &H44
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H12)
@@ -353,12 +353,12 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H1)
             WBuff(6) = Chr(&H68)
             WBuff(7) = Chr(&H80)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H12
-            SomeBytes(3) = &H65
-            SomeBytes(4) = &H1
-            SomeBytes(5) = &H68
-            SomeBytes(6) = &H80
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H12
+            CrcBytes(3) = &H65
+            CrcBytes(4) = &H1
+            CrcBytes(5) = &H68
+            CrcBytes(6) = &H80
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H13)
@@ -366,12 +366,12 @@ Partial Public Class Form1
             WBuff(5) = Chr(&H1)
             WBuff(6) = Chr(&H74)
             WBuff(7) = Chr(&H80)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H13
-            SomeBytes(3) = &H71
-            SomeBytes(4) = &H1
-            SomeBytes(5) = &H74
-            SomeBytes(6) = &H80
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H13
+            CrcBytes(3) = &H71
+            CrcBytes(4) = &H1
+            CrcBytes(5) = &H74
+            CrcBytes(6) = &H80
             send_setting()
 
             LoadLBL.Text = "Camera"
@@ -384,30 +384,30 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(0)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = 0
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = 0
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H1)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H1
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H1
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H2)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H2
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H2
+            CrcBytes(3) = 0
             send_setting()
             WBuff(2) = Chr(&H1D)
             WBuff(3) = Chr(&H3)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H1D
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H1D
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 0
             send_setting()
 
         End If
@@ -423,30 +423,30 @@ Partial Public Class Form1
         Dim i As Integer
         Dim X As Object
         Dim letter_counter As Integer = 4
-        ' Pads twelve positions, WBuff(4..15) and SomeBytes(3..14), with &H10. Characters not
-        ' found in d leave the padding at their position instead of shifting later characters.
+        ' Pads twelve positions, WBuff(4..15) and CrcBytes(3..14), with &H10. Characters not
+        ' found in char_codes leave the padding at their position instead of shifting later characters.
         ' Empty text sends all padding.
         Do
             WBuff(letter_counter) = Chr(&H10)
-            SomeBytes(letter_counter - 1) = &H10
+            CrcBytes(letter_counter - 1) = &H10
             letter_counter = letter_counter + 1
         Loop Until (letter_counter > 15)
 
         i = 1
 
         stringLength = Len(Text2_in.Text)
-        ' Mid is 1-based, so character i goes to WBuff(i + 3) and SomeBytes(i + 2). Only twelve
+        ' Mid is 1-based, so character i goes to WBuff(i + 3) and CrcBytes(i + 2). Only twelve
         ' positions are padded, so a text longer than twelve characters writes past them.
         For i = i To stringLength
 
             X = Mid(Text2_in.Text, i, 1)
 
-            If d.Exists(X) Then
+            If char_codes.Exists(X) Then
 
 
-                WBuff(i + 3) = Chr(d.item(X))
+                WBuff(i + 3) = Chr(char_codes.item(X))
 
-                SomeBytes(i + 2) = d.item(X)
+                CrcBytes(i + 2) = char_codes.item(X)
             End If
 
 
@@ -456,8 +456,8 @@ Partial Public Class Form1
         ' buffers.
         WBuff(2) = Chr(&H10)
         WBuff(3) = Chr(&H1)
-        SomeBytes(1) = &H10
-        SomeBytes(2) = &H1
+        CrcBytes(1) = &H10
+        CrcBytes(2) = &H1
         send_setting()
 
 
@@ -468,30 +468,30 @@ Partial Public Class Form1
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(3)
             WBuff(4) = Chr(0)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 0
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 0
         ElseIf loc2_bl_radio.Checked = True Then
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(3)
             WBuff(4) = Chr(1)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 1
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 1
         ElseIf loc2_tr_radio.Checked = True Then
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(3)
             WBuff(4) = Chr(2)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 2
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 2
         ElseIf loc2_br_radio.Checked = True Then
             WBuff(2) = Chr(&H10)
             WBuff(3) = Chr(3)
             WBuff(4) = Chr(3)
-            SomeBytes(1) = &H10
-            SomeBytes(2) = &H3
-            SomeBytes(3) = 3
+            CrcBytes(1) = &H10
+            CrcBytes(2) = &H3
+            CrcBytes(3) = 3
         End If
         send_setting()
     End Sub

@@ -243,8 +243,8 @@ Partial Public Class Form1
     'This block was inserted to capture images
     Private Sub GenericFilter1_ProcessData(ByVal Sender As Object, ByVal Args As Ixvotix.VideoLab.VideoProcessDataEventArgs) Handles GenericFilter1.ProcessData
         ' This runs for every frame while GenericFilter1 is connected, which only happens inside
-        ' Cap. abitmap always holds the latest frame.
-        abitmap = Args.InBuffer.ToBitmap
+        ' Cap. last_frame always holds the latest frame.
+        last_frame = Args.InBuffer.ToBitmap
     End Sub
     'END CAPTURE BLOCK
 
@@ -502,12 +502,12 @@ Partial Public Class Form1
             Dim bmap As Drawing.Bitmap = Nothing
             Try
                 ' GenericFilter1 only receives frames while connected. The pause gives ProcessData
-                ' time to store at least one frame in abitmap.
+                ' time to store at least one frame in last_frame.
                 ChangeRate1.OutputPin.Connect(GenericFilter1.InputPin)
                 Sleep(500)
                 ' The frame is copied and scaled to BitWidth x BitHeight. Each format below saves
                 ' this same copy.
-                bmap = New Drawing.Bitmap(abitmap, BitWidth, BitHeight)
+                bmap = New Drawing.Bitmap(last_frame, BitWidth, BitHeight)
                 ' Any exception skips the remaining formats and is shown.
                 If BMP_Check.Checked Then
                     bmap.Save(formatted_capname & ".bmp", Drawing.Imaging.ImageFormat.Bmp)

@@ -251,7 +251,7 @@ Partial Public Class Form1
 
     Private sense_time As Integer
     Private park As Boolean
-    Private SomeBytes(15) As Byte
+    Private CrcBytes(15) As Byte
 
 
     ''' <summary>
@@ -288,7 +288,7 @@ Partial Public Class Form1
     ''' not free the previous image; that only happens through Dispose or finalization.
     ''' </summary>
     Private args As System.Drawing.Bitmap
-    Private abitmap As Bitmap
+    Private last_frame As Bitmap
     Private ports() As String
     ''' <summary>
     ''' A Declare inside a class is implicitly Shared. Within this class an unqualified Sleep binds
@@ -298,9 +298,9 @@ Partial Public Class Form1
     ''' </summary>
     Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     ''' <summary>
-    ''' With no As clause, both names in this list are Object.
+    ''' With no As clause, this field is Object.
     ''' </summary>
-    Private d2
+    Private code_chars
     ''' <summary>
     ''' With no As clause, both names in this list are Object.
     ''' </summary>
