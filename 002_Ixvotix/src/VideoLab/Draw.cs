@@ -49,8 +49,7 @@ namespace Ixvotix.VideoLab
 
 				if( Get_Own_Handle() != 0 )
 				{
-					Color	AColor = BackgroundColor;
-					AVCL_TMP_Storage.BackgroundColor.Set( AColor );
+					AVCL_TMP_Storage.BackgroundColor.Set( BackgroundColor );
 				}
 
 				__VCL_TMP_Storage__ = AVCL_TMP_Storage;
@@ -70,8 +69,7 @@ namespace Ixvotix.VideoLab
 
 					if( AVCL_TMP_Storage.BackgroundColor.IsAssigned())
 					{
-						Color	AColor = AVCL_TMP_Storage.BackgroundColor.Get();
-			            BackgroundColor = AColor;
+			            BackgroundColor = AVCL_TMP_Storage.BackgroundColor.Get();
 					}
 
 					var ADisposable = AVCL_TMP_Storage as IDisposable;
@@ -148,9 +146,7 @@ namespace Ixvotix.VideoLab
 
 				if( Get_Own_Handle() != 0 )
 				{
-					uint v = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "BackgroundColor" );
-
-					return Vcl.Native.Access.GetFromAlphaColorVCL( v );
+					return Vcl.Native.Access.GetFromAlphaColorVCL( Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "BackgroundColor" ) );
 				}
 
 				return Color.Transparent;

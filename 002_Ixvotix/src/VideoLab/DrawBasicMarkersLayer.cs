@@ -19,8 +19,7 @@ private __T_VCL_TMP_STORAGE__ __VCL_TMP_Storage__ = null;
 
 public override bool Get_Has_Storage()
 {
-	bool VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Has_Storage = (__VCL_TMP_Storage__ != null);
-	return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Has_Storage;
+	return (__VCL_TMP_Storage__ != null);
 }
 
 public override void VCL_PopulateStorage(bool InvalidateHandle)
@@ -33,8 +32,7 @@ public override void VCL_PopulateStorage(bool InvalidateHandle)
 			tmp_storage.Shape.Set( Shape );
 			tmp_storage.Size.Set( Size );
 			tmp_storage.Highlighted.Set( Highlighted );
-			System.Drawing.Color tmp_Highlghtc = HighlghtColor;
-			tmp_storage.HighlghtColor.Set( tmp_Highlghtc );
+			tmp_storage.HighlghtColor.Set( HighlghtColor );
 		}
 		__VCL_TMP_Storage__ = tmp_storage;
 	}
@@ -50,7 +48,7 @@ public override void VCL_PopulateFromStorage()
 		if( tmp_storage.Shape.IsAssigned() ) Shape = tmp_storage.Shape.Get();
 		if( tmp_storage.Size.IsAssigned() ) Size = tmp_storage.Size.Get();
 		if( tmp_storage.Highlighted.IsAssigned() ) Highlighted = tmp_storage.Highlighted.Get();
-		if( tmp_storage.HighlghtColor.IsAssigned() ) { System.Drawing.Color tmp = tmp_storage.HighlghtColor.Get() ; HighlghtColor = tmp; }
+		if( tmp_storage.HighlghtColor.IsAssigned() ) HighlghtColor = tmp_storage.HighlghtColor.Get();
 		var dispose = tmp_storage as System.IDisposable;
 		if( dispose != null )
 			dispose.Dispose();
@@ -66,8 +64,7 @@ public Vcl.VclPen Pen
 {
 	get
 	{
-		Vcl.VclPen VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Pen = __m_VCL_Pen;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Pen;
+		return __m_VCL_Pen;
 	}
 	set
 	{
@@ -84,8 +81,7 @@ public Ixvotix.SignalLab.DisplayBrush Brush
 {
 	get
 	{
-		Ixvotix.SignalLab.DisplayBrush VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Brus = __m_VCL_Brush;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Brus;
+		return __m_VCL_Brush;
 	}
 	set
 	{
@@ -102,8 +98,7 @@ public Ixvotix.SignalLab.OptionalLabel Labels
 {
 	get
 	{
-		Ixvotix.SignalLab.OptionalLabel VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Labe = __m_VCL_Labels;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Labe;
+		return __m_VCL_Labels;
 	}
 	set
 	{
@@ -150,8 +145,7 @@ public uint Size
 		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = __VCL_TMP_Storage__.Size.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				uint tmp = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Size");
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = tmp;
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Size");
 			}
 		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = 5;
 		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz;
@@ -178,8 +172,7 @@ public bool Highlighted
 		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.Highlighted.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				int tmp = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Highlighted");
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = (tmp != 0);
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = (Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Highlighted") != 0);
 			}
 		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = false;
 		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
@@ -206,9 +199,7 @@ public System.Drawing.Color HighlghtColor
 		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.HighlghtColor.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				int VCL_Temp_TvclColor_tmp = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "HighlghtColor");
-				System.Drawing.Color tmp = Vcl.Native.Access.GetFromColorVCL( VCL_Temp_TvclColor_tmp );
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = tmp;
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = Vcl.Native.Access.GetFromColorVCL( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "HighlghtColor") );
 			}
 		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = System.Drawing.Color.Yellow;
 		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
@@ -219,8 +210,7 @@ public System.Drawing.Color HighlghtColor
 			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 		if( __VCL_TMP_Storage__ != null ) __VCL_TMP_Storage__.HighlghtColor.Set( value ); else 
 		{
-			int tmp = Vcl.Native.Access.GetVCLColor( value );
-			Vcl.Native.Access.VCL_SetIntegerProperty(Get_VCL_Handle(), "HighlghtColor", tmp);
+			Vcl.Native.Access.VCL_SetIntegerProperty(Get_VCL_Handle(), "HighlghtColor", Vcl.Native.Access.GetVCLColor( value ));
 		}
 	}
 }

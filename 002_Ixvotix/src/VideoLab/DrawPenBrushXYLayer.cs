@@ -17,8 +17,7 @@ private SignalLab.GPOptionalMultiPen __m_VCL_Pen;	[System.ComponentModel.Designe
 	{
 		get
 		{
-			Ixvotix.SignalLab.GPOptionalMultiPen pen = __m_VCL_Pen;
-			return pen;
+			return __m_VCL_Pen;
 		}
 	
 		set
@@ -37,8 +36,7 @@ private SignalLab.GPBrush __m_VCL_Brush;	[System.ComponentModel.Browsable( true 
 	{
 		get
 		{
-			Ixvotix.SignalLab.GPBrush brush = __m_VCL_Brush;
-			return brush;
+			return __m_VCL_Brush;
 		}
 	
 		set

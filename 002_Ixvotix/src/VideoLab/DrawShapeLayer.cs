@@ -19,8 +19,7 @@ private class __T_VCL_TMP_STORAGE__
 private __T_VCL_TMP_STORAGE__ __VCL_TMP_Storage__;
 public override bool Get_Has_Storage()
 {
-	bool hasStorage = __VCL_TMP_Storage__ != null ;
-	return hasStorage;
+	return __VCL_TMP_Storage__ != null;
 }
 public override void VCL_PopulateStorage( bool InvalidateHandle )
 {
@@ -115,8 +114,7 @@ public override void VCL_PopulateFromStorage()
 			else
 			if( Get_Own_Handle() != 0 )
 			{
-				float nativeWidth = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Width" );
-				width = nativeWidth;
+				width = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Width" );
 			}
 			else
 				width = 0;
@@ -154,8 +152,7 @@ public override void VCL_PopulateFromStorage()
 			else
 			if( Get_Own_Handle() != 0 )
 			{
-				float nativeHeight = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Height" );
-				height = nativeHeight;
+				height = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Height" );
 			}
 			else
 				height = 0;
@@ -187,8 +184,7 @@ private SignalLab.GPSize __m_VCL_CornerSize;	[System.ComponentModel.DesignerSeri
 	{
 		get
 		{
-			Ixvotix.SignalLab.GPSize cornerSize = __m_VCL_CornerSize;
-			return cornerSize;
+			return __m_VCL_CornerSize;
 		}
 	
 		set

@@ -17,8 +17,7 @@ private class __T_VCL_TMP_STORAGE__
 private __T_VCL_TMP_STORAGE__ __VCL_TMP_Storage__;
 public override bool Get_Has_Storage()
 {
-	bool hasStorage = __VCL_TMP_Storage__ != null ;
-	return hasStorage;
+	return __VCL_TMP_Storage__ != null;
 }
 public override void VCL_PopulateStorage( bool InvalidateHandle )
 {
@@ -62,8 +61,7 @@ private SignalLab.GPFont __m_VCL_Font;	[System.ComponentModel.DesignerSerializat
 	{
 		get
 		{
-			Ixvotix.SignalLab.GPFont font = __m_VCL_Font;
-			return font;
+			return __m_VCL_Font;
 		}
 	
 		set
@@ -89,8 +87,7 @@ private SignalLab.GPFont __m_VCL_Font;	[System.ComponentModel.DesignerSerializat
 			else
 			if( Get_Own_Handle() != 0 )
 			{
-				string nativeText = Vcl.Native.Access.VCL_GetStringProperty( Get_VCL_Handle(), "Text" );
-				text = nativeText;
+				text = Vcl.Native.Access.VCL_GetStringProperty( Get_VCL_Handle(), "Text" );
 			}
 			else
 				text = "";

@@ -16,8 +16,7 @@ public class DrawXYLayer : Ixvotix.SignalLab.DrawLayer
 
 public override bool Get_Has_Storage()
 {
-	bool VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Has_Storage = (__VCL_TMP_Storage__ != null);
-	return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Has_Storage;
+	return (__VCL_TMP_Storage__ != null);
 }
 
 public override void VCL_PopulateStorage(bool InvalidateHandle)
@@ -64,8 +63,7 @@ public float X
 		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = __VCL_TMP_Storage__.X.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				float tmp = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "X");
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = tmp;
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "X");
 			}
 		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = 0;
 		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X;
@@ -91,8 +89,7 @@ public float Y
 		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = __VCL_TMP_Storage__.Y.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				float tmp = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Y");
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = tmp;
+				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Y");
 			}
 		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = 0;
 		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y;

@@ -22,8 +22,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 	[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)]
 	public override bool	Get_Has_Storage()
 	{
-		bool retValue = ( __VCL_TMP_Storage__ ) != ( null );
-		return retValue;
+		return __VCL_TMP_Storage__ != null;
 	}
 	
 	public override void VCL_PopulateStorage( [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool InvalidateHandle ) 
@@ -85,8 +84,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 				result = __VCL_TMP_Storage__.Width.Get();
 			} else if ( Get_Own_Handle() != 0 )
 			{
-				uint intResult = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Width" );
-				result = intResult;
+				result = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Width" );
 			} else
 				result = 240;
 			return result;
@@ -120,8 +118,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 				result = __VCL_TMP_Storage__.Height.Get();
 			} else if ( Get_Own_Handle() != 0 )
 			{
-				uint intResult = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Height" );
-				result = intResult;
+				result = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Height" );
 			} else
 				result = 180;
 			return result;

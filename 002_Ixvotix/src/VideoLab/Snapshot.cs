@@ -21,8 +21,7 @@ public class Snapshot : Ixvotix.VideoLab.CommonFilter
 	[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)]
 	public override bool Get_Has_Storage()
 	{
-		bool retValue = ( __VCL_TMP_Storage__ ) != ( null );
-		return retValue;
+		return __VCL_TMP_Storage__ != null;
 	}
 	
 	public override void VCL_PopulateStorage( [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool InvalidateHandle )
@@ -88,8 +87,7 @@ public class Snapshot : Ixvotix.VideoLab.CommonFilter
 			} 
 			else if ( Get_Own_Handle() != 0 )
 			{
-				int intResult = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "PreserveFrameRate" );
-				retValue = intResult != 0;
+				retValue = Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "PreserveFrameRate" ) != 0;
 			} else
 				retValue = false;
 			
@@ -113,8 +111,7 @@ public class Snapshot : Ixvotix.VideoLab.CommonFilter
 	[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)]
 	public bool TakeSnapshot()
 	{
-		bool result = Ixvotix.VideoLab.Native.TVLSnapshot.TakeSnapshot( Get_Own_Handle() );
-		return result;
+		return Ixvotix.VideoLab.Native.TVLSnapshot.TakeSnapshot( Get_Own_Handle() );
 	}
 
 	public override void _VCL_RegisterPins()
