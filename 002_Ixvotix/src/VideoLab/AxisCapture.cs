@@ -189,12 +189,12 @@ public class AxisCapture : Vcl.VclComponent
 		get
 		{
 			if( __VCL_TMP_Storage__ != null )
-				return( (double)(__VCL_TMP_Storage__.FrameRate.Get()) );
+				return( __VCL_TMP_Storage__.FrameRate.Get() );
 				
 			if( Get_Own_Handle() != 0 )
-				return (double)( Vcl.Native.Access.VCL_GetDoubleProperty( Get_VCL_Handle(), @"FrameRate" ) );
+				return Vcl.Native.Access.VCL_GetDoubleProperty( Get_VCL_Handle(), @"FrameRate" );
 			else
-				return (double)(0);
+				return 0;
 		}
 		set
 		{
@@ -218,12 +218,12 @@ public class AxisCapture : Vcl.VclComponent
 		get
 		{
 			if( __VCL_TMP_Storage__ != null )
-				return( (bool)(__VCL_TMP_Storage__.Enabled.Get()) );
+				return( __VCL_TMP_Storage__.Enabled.Get() );
 
 			if( Get_Own_Handle() != 0 )
-			    return (bool)(Ixvotix.VideoLab.Native.TVLAxisCapture.GetEnabled( Get_Own_Handle() ) );
+			    return Ixvotix.VideoLab.Native.TVLAxisCapture.GetEnabled( Get_Own_Handle() );
 			else
-				return (bool)(true);
+				return true;
 		}
 		set
 		{
@@ -247,12 +247,12 @@ public class AxisCapture : Vcl.VclComponent
 		get
 		{
 			if( __VCL_TMP_Storage__ != null )
-				return( (string)(__VCL_TMP_Storage__.URL.Get()) );
+				return( __VCL_TMP_Storage__.URL.Get() );
 				
 			if( Get_Own_Handle() != 0 )
-				return (string)( Vcl.Native.Access.VCL_GetStringProperty( Get_VCL_Handle(), @"URL" ) );
+				return Vcl.Native.Access.VCL_GetStringProperty( Get_VCL_Handle(), @"URL" );
 			else
-				return (string)(@"");
+				return @"";
 		}
 		set
 		{

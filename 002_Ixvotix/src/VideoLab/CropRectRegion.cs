@@ -151,7 +151,7 @@ try
 	if( container.Get_Has_Storage() )
 		__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();		
 		
-	if( (object)other == null )
+	if( other == null )
 		return;
 
 	if( other.__VCL_TMP_Storage__ != null )
@@ -201,7 +201,7 @@ try
 	if( container.Get_Has_Storage() )
 		__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();		
 		
-	if( (object)other == null )
+	if( other == null )
 		return;
 
 	if( other.__VCL_TMP_Storage__ != null )

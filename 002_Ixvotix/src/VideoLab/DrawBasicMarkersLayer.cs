@@ -159,7 +159,7 @@ public uint Size
 	}
 }
 
-[System.ComponentModel.DefaultValue((bool) (false))]
+[System.ComponentModel.DefaultValue(false)]
 [System.ComponentModel.Browsable(true)]
 [System.ComponentModel.Description("Specifies if the labels with be drawn as highlighted.")]
 [System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]
@@ -186,7 +186,7 @@ public bool Highlighted
 	}
 }
 
-[System.ComponentModel.DefaultValue((System.Drawing.KnownColor) (System.Drawing.KnownColor.Yellow))]
+[System.ComponentModel.DefaultValue(System.Drawing.KnownColor.Yellow)]
 [System.ComponentModel.Browsable(true)]
 [System.ComponentModel.Editor(typeof(Ixvotix.Design.VideoLabAdditional.LocalPropertyEditor), typeof(System.Drawing.Design.UITypeEditor))]
 [System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Visible)]

@@ -52,8 +52,8 @@ public class DrawMarker : Vcl.VclCollectionItem
 			if( __T_TMP_Storage__.Y.IsAssigned() )
 				Y = __T_TMP_Storage__.Y.Get();
 
-			if( (object)__T_TMP_Storage__ is System.IDisposable )
-				( (object)__T_TMP_Storage__ as System.IDisposable ).Dispose();
+			if( __T_TMP_Storage__ is System.IDisposable )
+				( __T_TMP_Storage__ as System.IDisposable ).Dispose();
 		}
 
 		base.VCL_PopulateFromStorage();
@@ -140,7 +140,7 @@ base.VCL_DestroyIntStorge();
     {
     }
 
-    public DrawMarker( Vcl.IVclContainer container, int handle, DrawMarker other ) : base( container, handle, ( Vcl.VclCollectionItem ) other )
+    public DrawMarker( Vcl.IVclContainer container, int handle, DrawMarker other ) : base( container, handle, other )
     {
     bool initialized = false;
     try
@@ -149,7 +149,7 @@ base.VCL_DestroyIntStorge();
 		if( container.Get_Has_Storage() )
 			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 
-        if( (object)other == null )
+        if( other == null )
         {
             initialized = true;
             return;
@@ -215,7 +215,7 @@ base.VCL_DestroyIntStorge();
 
     }
 
-    public DrawMarker( Vcl.IVclContainer container, string property_name, DrawMarker other ) : base( container, property_name, ( Vcl.VclCollectionItem ) other )
+    public DrawMarker( Vcl.IVclContainer container, string property_name, DrawMarker other ) : base( container, property_name, other )
     {
     bool initialized = false;
     try
@@ -224,7 +224,7 @@ base.VCL_DestroyIntStorge();
 		if( container.Get_Has_Storage() )
 			__VCL_TMP_Storage__ = new __T_VCL_TMP_STORAGE__();
 
-        if( (object)other == null )
+        if( other == null )
         {
             initialized = true;
             return;

@@ -23,7 +23,7 @@ private SignalLab.GPOptionalMultiPen __m_VCL_Pen;	[System.ComponentModel.Designe
 		set
 		{
 			Remove_VCL_Child( __m_VCL_Pen);
-			__m_VCL_Pen = new Ixvotix.SignalLab.GPOptionalMultiPen( (Vcl.IVclContainer)this, "Pen", value );
+			__m_VCL_Pen = new Ixvotix.SignalLab.GPOptionalMultiPen( this, "Pen", value );
 		}
 	}
 	
@@ -42,7 +42,7 @@ private SignalLab.GPBrush __m_VCL_Brush;	[System.ComponentModel.Browsable( true 
 		set
 		{
 			Remove_VCL_Child( __m_VCL_Brush);
-			__m_VCL_Brush = new Ixvotix.SignalLab.GPBrush( (Vcl.IVclContainer)this, "Brush", value );
+			__m_VCL_Brush = new Ixvotix.SignalLab.GPBrush( this, "Brush", value );
 		}
 	}
 	
@@ -56,9 +56,9 @@ public override void VCL_DestroyIntStorge()
 protected new void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 {
 	Remove_VCL_Child( __m_VCL_Pen);
-	__m_VCL_Pen = new SignalLab.GPOptionalMultiPen( (Vcl.IVclContainer)this, "Pen");
+	__m_VCL_Pen = new SignalLab.GPOptionalMultiPen( this, "Pen");
 	Remove_VCL_Child( __m_VCL_Brush);
-	__m_VCL_Brush = new SignalLab.GPBrush( (Vcl.IVclContainer)this, "Brush");
+	__m_VCL_Brush = new SignalLab.GPBrush( this, "Brush");
 	base._VCL_InitializeDefaults( FormInitSection, true);
 }
 	

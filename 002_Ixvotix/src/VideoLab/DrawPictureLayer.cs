@@ -57,8 +57,8 @@ public class DrawPictureLayer : DrawXYLayer
 			if( __T_TMP_Storage__.AutoSize.IsAssigned() )
 				AutoSize = __T_TMP_Storage__.AutoSize.Get();
 
-			if( (object)__T_TMP_Storage__ is System.IDisposable )
-				( (object)__T_TMP_Storage__ as System.IDisposable ).Dispose();
+			if( __T_TMP_Storage__ is System.IDisposable )
+				( __T_TMP_Storage__ as System.IDisposable ).Dispose();
 		}
 
 		base.VCL_PopulateFromStorage();

@@ -190,7 +190,7 @@ private SignalLab.GPSize __m_VCL_CornerSize;	[System.ComponentModel.DesignerSeri
 		set
 		{
 			Remove_VCL_Child( __m_VCL_CornerSize);
-			__m_VCL_CornerSize = new Ixvotix.SignalLab.GPSize( (Vcl.IVclContainer)this, "CornerSize", value );
+			__m_VCL_CornerSize = new Ixvotix.SignalLab.GPSize( this, "CornerSize", value );
 		}
 	}
 	
@@ -224,7 +224,7 @@ protected new void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 	if( !Opened )
 		OpenVcl( "TVLDrawShapeLayer", FormInitSection, !m_FromDesignMode && m_InUpdate != 0 ? false : true );
 	Remove_VCL_Child( __m_VCL_CornerSize);
-	__m_VCL_CornerSize = new SignalLab.GPSize( (Vcl.IVclContainer)this, "CornerSize");
+	__m_VCL_CornerSize = new SignalLab.GPSize( this, "CornerSize");
 	base._VCL_InitializeDefaults( FormInitSection, true);
 }
 	

@@ -67,7 +67,7 @@ private SignalLab.GPFont __m_VCL_Font;	[System.ComponentModel.DesignerSerializat
 		set
 		{
 			Remove_VCL_Child( __m_VCL_Font);
-			__m_VCL_Font = new Ixvotix.SignalLab.GPFont( (Vcl.IVclContainer)this, "Font", value );
+			__m_VCL_Font = new Ixvotix.SignalLab.GPFont( this, "Font", value );
 		}
 	}
 	
@@ -140,7 +140,7 @@ protected new void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 	if( !Opened )
 		OpenVcl( "TVLDrawTextLayer", FormInitSection, !m_FromDesignMode && m_InUpdate != 0 ? false : true );
 	Remove_VCL_Child( __m_VCL_Font);
-	__m_VCL_Font = new SignalLab.GPFont( (Vcl.IVclContainer)this, "Font");
+	__m_VCL_Font = new SignalLab.GPFont( this, "Font");
 	base._VCL_InitializeDefaults( FormInitSection, true);
 }
 	

@@ -132,7 +132,7 @@ namespace Ixvotix.VideoLab
 				else if( Get_Own_Handle() != 0 )
 					return (ushort)( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Width" ) );
 				else
-					return (ushort)240;
+					return 240;
 			}
 			set
 			{
@@ -143,7 +143,7 @@ namespace Ixvotix.VideoLab
 				if( __VCL_TMP_Storage__ != null )
 					__VCL_TMP_Storage__.Width.Set( value );
 				else
-					Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Width", (int)( value ) );
+					Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Width", value );
 			}
 		}
 		
@@ -161,7 +161,7 @@ namespace Ixvotix.VideoLab
 				else if( Get_Own_Handle() != 0 )
 					return (ushort)( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Height" ) );
 				else
-					return (ushort)180;
+					return 180;
 			}
 			set
 			{
@@ -172,7 +172,7 @@ namespace Ixvotix.VideoLab
 				if( __VCL_TMP_Storage__ != null )
 					__VCL_TMP_Storage__.Height.Set( value );
 				else
-					Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Height", (int)( value ) );
+					Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Height", value );
 			}
 		}
 
