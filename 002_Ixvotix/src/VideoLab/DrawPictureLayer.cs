@@ -175,7 +175,7 @@ public class DrawPictureLayer : DrawXYLayer
 				__VCL_TMP_Storage__.Stretched.Set( value );
 
 			else
-				Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Stretched", ( value != false ) ? 1 : 0 );
+				Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "Stretched", value ? 1 : 0 );
 		}
 	}
 
@@ -209,7 +209,7 @@ public class DrawPictureLayer : DrawXYLayer
 				__VCL_TMP_Storage__.AutoSize.Set( value );
 
 			else
-				Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "AutoSize", ( value != false ) ? 1 : 0 );
+				Vcl.Native.Access.VCL_SetIntegerProperty( Get_VCL_Handle(), "AutoSize", value ? 1 : 0 );
 		}
 	}
 

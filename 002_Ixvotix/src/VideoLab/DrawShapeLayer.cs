@@ -222,7 +222,7 @@ protected new void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 {
 	Ixvotix.VideoLab.Native.TVLDrawShapeLayer._LoagVCLLibrary_();
 	if( !Opened )
-		OpenVcl( "TVLDrawShapeLayer", FormInitSection, !m_FromDesignMode && m_InUpdate != 0 ? false : true );
+		OpenVcl( "TVLDrawShapeLayer", FormInitSection, !( !m_FromDesignMode && m_InUpdate != 0 ) );
 	Remove_VCL_Child( __m_VCL_CornerSize);
 	__m_VCL_CornerSize = new SignalLab.GPSize( this, "CornerSize");
 	base._VCL_InitializeDefaults( FormInitSection, true);

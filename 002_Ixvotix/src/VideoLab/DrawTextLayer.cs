@@ -138,7 +138,7 @@ protected new void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 {
 	Ixvotix.VideoLab.Native.TVLDrawTextLayer._LoagVCLLibrary_();
 	if( !Opened )
-		OpenVcl( "TVLDrawTextLayer", FormInitSection, !m_FromDesignMode && m_InUpdate != 0 ? false : true );
+		OpenVcl( "TVLDrawTextLayer", FormInitSection, !( !m_FromDesignMode && m_InUpdate != 0 ) );
 	Remove_VCL_Child( __m_VCL_Font);
 	__m_VCL_Font = new SignalLab.GPFont( this, "Font");
 	base._VCL_InitializeDefaults( FormInitSection, true);

@@ -31,7 +31,7 @@ namespace Ixvotix.VideoLab
 		[return: MarshalAs(UnmanagedType.U1)]
 		public override bool Get_Has_Storage()
 		{
-			return ( __VCL_TMP_Storage__ != null ) ? true : false;
+			return ( __VCL_TMP_Storage__ != null );
 		}
 		
 		public override void VCL_PopulateStorage( [MarshalAs(UnmanagedType.U1)]bool InvalidateHandle  )
@@ -308,7 +308,7 @@ namespace Ixvotix.VideoLab
 
 		protected override void Dispose( [MarshalAs(UnmanagedType.U1)] bool Disposing )
 		{
-			if( Disposing == true )
+			if( Disposing )
 			{
 				try
 				{

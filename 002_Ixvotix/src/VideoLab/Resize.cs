@@ -30,7 +30,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 		if ( __VCL_TMP_Storage__ == null )
 		{
 			__T_VCL_TMP_STORAGE__ LocalTemp = new __T_VCL_TMP_STORAGE__();
-			if ( ( Get_Own_Handle() ) != ( 0 ) )
+			if ( Get_Own_Handle() != 0 )
 			{
 				LocalTemp.Width.Set( Width );
 				LocalTemp.Height.Set( Height );
@@ -42,7 +42,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 	
 	public override void VCL_PopulateFromStorage() 
 	{
-		if ( ( ( Get_Own_Handle() ) != ( 0 ) ) && ( __VCL_TMP_Storage__ != null ) )
+		if ( ( Get_Own_Handle() != 0 ) && ( __VCL_TMP_Storage__ != null ) )
 		{
 			__T_VCL_TMP_STORAGE__ LocalTemp = __VCL_TMP_Storage__;
 			__VCL_TMP_Storage__ = null;
