@@ -116,12 +116,12 @@ public Ixvotix.SignalLab.DisplayMarkerShape Shape
 {
 	get
 	{
-		Ixvotix.SignalLab.DisplayMarkerShape VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = __VCL_TMP_Storage__.Shape.Get(); else 
+		Ixvotix.SignalLab.DisplayMarkerShape result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.Shape.Get(); else 
 		if( Get_Own_Handle() != 0 )
-			VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = (Ixvotix.SignalLab.DisplayMarkerShape)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Shape");
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha = (Ixvotix.SignalLab.DisplayMarkerShape)4;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Sha;
+			result = (Ixvotix.SignalLab.DisplayMarkerShape)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Shape");
+		else result = (Ixvotix.SignalLab.DisplayMarkerShape)4;
+		return result;
 	}
 	set
 	{
@@ -141,14 +141,14 @@ public uint Size
 {
 	get
 	{
-		uint VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = __VCL_TMP_Storage__.Size.Get(); else 
+		uint result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.Size.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Size");
+				result = Vcl.Native.Access.VCL_GetCardinalProperty( Get_VCL_Handle(), "Size");
 			}
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz = 5;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Siz;
+		else result = 5;
+		return result;
 	}
 	set
 	{
@@ -168,14 +168,14 @@ public bool Highlighted
 {
 	get
 	{
-		bool VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.Highlighted.Get(); else 
+		bool result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.Highlighted.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = (Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Highlighted") != 0);
+				result = (Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "Highlighted") != 0);
 			}
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = false;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+		else result = false;
+		return result;
 	}
 	set
 	{
@@ -195,14 +195,14 @@ public System.Drawing.Color HighlghtColor
 {
 	get
 	{
-		System.Drawing.Color VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = __VCL_TMP_Storage__.HighlghtColor.Get(); else 
+		System.Drawing.Color result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.HighlghtColor.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = Vcl.Native.Access.GetFromColorVCL( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "HighlghtColor") );
+				result = Vcl.Native.Access.GetFromColorVCL( Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "HighlghtColor") );
 			}
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig = System.Drawing.Color.Yellow;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawBasicMarkersLayer_Get_Hig;
+		else result = System.Drawing.Color.Yellow;
+		return result;
 	}
 	set
 	{

@@ -59,14 +59,14 @@ public float X
 {
 	get
 	{
-		float VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = __VCL_TMP_Storage__.X.Get(); else 
+		float result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.X.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "X");
+				result = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "X");
 			}
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X = 0;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_X;
+		else result = 0;
+		return result;
 	}
 	set
 	{
@@ -85,14 +85,14 @@ public float Y
 {
 	get
 	{
-		float VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = __VCL_TMP_Storage__.Y.Get(); else 
+		float result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.Y.Get(); else 
 		if( Get_Own_Handle() != 0 )
 			{
-				VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Y");
+				result = Vcl.Native.Access.VCL_GetFloatProperty( Get_VCL_Handle(), "Y");
 			}
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y = 0;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_Y;
+		else result = 0;
+		return result;
 	}
 	set
 	{
@@ -112,12 +112,12 @@ public Ixvotix.SignalLab.CoordinateMode CoordinateMode
 {
 	get
 	{
-		Ixvotix.SignalLab.CoordinateMode VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode;
-		if( __VCL_TMP_Storage__ != null ) VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = __VCL_TMP_Storage__.CoordinateMode.Get(); else 
+		Ixvotix.SignalLab.CoordinateMode result;
+		if( __VCL_TMP_Storage__ != null ) result = __VCL_TMP_Storage__.CoordinateMode.Get(); else 
 		if( Get_Own_Handle() != 0 )
-			VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = (Ixvotix.SignalLab.CoordinateMode)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "CoordinateMode");
-		else VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode = (Ixvotix.SignalLab.CoordinateMode)0;
-		return VCL_Temp_Result_Ixvotix_VideoLab_DrawXYLayer_Get_CoordinateMode;
+			result = (Ixvotix.SignalLab.CoordinateMode)Vcl.Native.Access.VCL_GetIntegerProperty( Get_VCL_Handle(), "CoordinateMode");
+		else result = (Ixvotix.SignalLab.CoordinateMode)0;
+		return result;
 	}
 	set
 	{
