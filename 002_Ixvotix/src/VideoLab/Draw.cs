@@ -237,86 +237,86 @@ namespace Ixvotix.VideoLab
 		}
 		public Draw( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), true );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public Draw( IComponent root, bool FormInitSection ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public Draw( bool FormInitSection ) : base( FormInitSection )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( FormInitSection, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 
 		public Draw( IContainer container ) : base( container )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( container != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public Draw( IComponent root ) : base( root )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 
@@ -324,31 +324,31 @@ namespace Ixvotix.VideoLab
 		}
 		public Draw( int v ) : base ( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, true );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public Draw() : base( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 

@@ -245,113 +245,113 @@ protected void _VCL_InitializeDefaults(bool FormInitSection, bool Opened)
 
 public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002) : base(root, FormInitSection, false)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		m_InUpdate ++;
 		_VCL_InitializeDefaults((root != null), true);
 		m_InUpdate --;
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection) : base(root, FormInitSection, false)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		m_InUpdate ++;
 		_VCL_InitializeDefaults((root != null), false);
 		m_InUpdate --;
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer(bool FormInitSection) : base(FormInitSection)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		_VCL_InitializeDefaults(FormInitSection, false);
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer(System.ComponentModel.IContainer container) : base(container)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		m_InUpdate ++;
 		_VCL_InitializeDefaults((container != null), false);
 		m_InUpdate --;
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer(System.ComponentModel.IComponent root) : base(root)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		m_InUpdate ++;
 		_VCL_InitializeDefaults((root != null), false);
 		m_InUpdate --;
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer(int v) : base(100)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		_VCL_InitializeDefaults(false, true);
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }
 //---------------------------------------------------------------------------
 public DrawBasicMarkersLayer() : base(100)
 {
-	bool __Temp_Seen_Exception = false;
+	bool initialized = false;
 	try
 	{
 		_VCL_InitializeDefaults(false, false);
-		__Temp_Seen_Exception = true;
+		initialized = true;
 	}
 	finally
 	{
-		if(!__Temp_Seen_Exception)
+		if(!initialized)
 			base.Dispose( true );
 	}
 }

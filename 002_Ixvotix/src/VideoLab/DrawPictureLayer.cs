@@ -332,16 +332,16 @@ base.VCL_DestroyIntStorge();
 
     public DrawPictureLayer( int v ) : base(  100 )
     {
-    bool __throwHelper__ = false;
+    bool initialized = false;
     try
     {
         _VCL_InitializeDefaults( false, true );
-        __throwHelper__ = true;
+        initialized = true;
     }
 
     finally
     {
-        if( !__throwHelper__ )
+        if( !initialized )
             base.Dispose( true );
 
     }

@@ -49,86 +49,86 @@ namespace Ixvotix.VideoLab
 		}
 		public GrayScale( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), true );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public GrayScale( IComponent root, bool FormInitSection ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public GrayScale( bool FormInitSection ) : base( FormInitSection )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( FormInitSection, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 
 		public GrayScale( IContainer container ) : base( container )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( container != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public GrayScale( IComponent root ) : base( root )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 
@@ -136,31 +136,31 @@ namespace Ixvotix.VideoLab
 		}
 		public GrayScale( int v ) : base ( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, true );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public GrayScale() : base( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 

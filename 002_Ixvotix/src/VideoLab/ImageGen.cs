@@ -101,86 +101,86 @@ namespace Ixvotix.VideoLab
 		}
 		public ImageGen( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), true );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public ImageGen( IComponent root, bool FormInitSection ) : base( root, FormInitSection, false )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public ImageGen( bool FormInitSection ) : base( FormInitSection )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( FormInitSection, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 
 		public ImageGen( IContainer container ) : base( container )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( container != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public ImageGen( IComponent root ) : base( root )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				++ m_InUpdate;
 				_VCL_InitializeDefaults( ( root != null ), false );
 				-- m_InUpdate;
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 
@@ -188,31 +188,31 @@ namespace Ixvotix.VideoLab
 		}
 		public ImageGen( int v ) : base ( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, true );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 		}
 		public ImageGen() : base( 100 )
 		{
-			bool AOwnHandleCreated = false;
+			bool initialized = false;
 			try
 			{
 				_VCL_InitializeDefaults( false, false );
 
-				AOwnHandleCreated = true;
+				initialized = true;
 			}
 			finally
 			{
-				if( !AOwnHandleCreated )
+				if( !initialized )
 				    base.Dispose( true );
 			}
 
