@@ -85,7 +85,7 @@ protected void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 }	
 	
 // Constructors/Destructors
-public Crop( System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false ) 
+public Crop( System.ComponentModel.IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false ) 
 {
 try
 {
@@ -168,7 +168,7 @@ catch
 }
 }
 
-public Crop( int v ) : base( 100 ) 
+public Crop( int dummy ) : base( 100 ) 
 {
 try
 {

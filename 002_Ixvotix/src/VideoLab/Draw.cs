@@ -161,9 +161,9 @@ namespace Ixvotix.VideoLab
 					__VCL_TMP_Storage__.BackgroundColor.Set( value );
 				else
 				{
-  					uint v = value.B | ((uint)value.G << 8 )| ((uint)value.R << 16 )| ((uint)value.A << 24 );
+  					uint argb = value.B | ((uint)value.G << 8 )| ((uint)value.R << 16 )| ((uint)value.A << 24 );
 
-					Vcl.Native.Access.VCL_SetCardinalProperty( Get_VCL_Handle(), "BackgroundColor", v );
+					Vcl.Native.Access.VCL_SetCardinalProperty( Get_VCL_Handle(), "BackgroundColor", argb );
 				}
 			}
 		}
@@ -235,7 +235,7 @@ namespace Ixvotix.VideoLab
 
     		base._VCL_InitializeDefaults( FormInitSection, true );
 		}
-		public Draw( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
+		public Draw( IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false )
 		{
 			bool initialized = false;
 			try
@@ -322,7 +322,7 @@ namespace Ixvotix.VideoLab
 
 
 		}
-		public Draw( int v ) : base ( 100 )
+		public Draw( int dummy ) : base ( 100 )
 		{
 			bool initialized = false;
 			try
@@ -354,11 +354,11 @@ namespace Ixvotix.VideoLab
 
 		}
 
-        protected override void Dispose( bool v )
+        protected override void Dispose( bool disposing )
         {
-            if( !v )
+            if( !disposing )
             {
-                base.Dispose( v );
+                base.Dispose( disposing );
                 return;
             }
 

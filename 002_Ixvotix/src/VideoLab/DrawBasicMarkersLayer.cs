@@ -243,7 +243,7 @@ protected void _VCL_InitializeDefaults(bool FormInitSection, bool Opened)
 	base._VCL_InitializeDefaults( FormInitSection, true );
 }
 
-public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002) : base(root, FormInitSection, false)
+public DrawBasicMarkersLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool dummy) : base(root, FormInitSection, false)
 {
 	bool initialized = false;
 	try
@@ -326,7 +326,7 @@ public DrawBasicMarkersLayer(System.ComponentModel.IComponent root) : base(root)
 	}
 }
 //---------------------------------------------------------------------------
-public DrawBasicMarkersLayer(int v) : base(100)
+public DrawBasicMarkersLayer(int dummy) : base(100)
 {
 	bool initialized = false;
 	try

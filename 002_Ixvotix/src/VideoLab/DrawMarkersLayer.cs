@@ -166,7 +166,7 @@ protected void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 }	
 	
 // Constructors/Destructors
-public DrawMarkersLayer( System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false ) 
+public DrawMarkersLayer( System.ComponentModel.IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false ) 
 {
 try
 {
@@ -232,7 +232,7 @@ catch
 }
 }
 
-public DrawMarkersLayer( int v ) : base( 100 ) 
+public DrawMarkersLayer( int dummy ) : base( 100 ) 
 {
 try
 {

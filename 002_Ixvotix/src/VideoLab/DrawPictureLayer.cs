@@ -252,7 +252,7 @@ base.VCL_DestroyIntStorge();
 
     }
 
-    public DrawPictureLayer( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs( System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs( System.Runtime.InteropServices.UnmanagedType.U1)] bool __unnamed002 ) : base( root, FormInitSection, false )
+    public DrawPictureLayer( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs( System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs( System.Runtime.InteropServices.UnmanagedType.U1)] bool dummy ) : base( root, FormInitSection, false )
     {
     bool initialized = false;
     try
@@ -330,7 +330,7 @@ base.VCL_DestroyIntStorge();
 
     }
 
-    public DrawPictureLayer( int v ) : base(  100 )
+    public DrawPictureLayer( int dummy ) : base(  100 )
     {
     bool initialized = false;
     try

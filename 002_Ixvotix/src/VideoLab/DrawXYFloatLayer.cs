@@ -94,7 +94,7 @@ protected void _VCL_InitializeDefaults( bool FormInitSection, bool Opened )
 }	
 	
 // Constructors/Destructors
-public DrawXYFloatLayer( System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false ) 
+public DrawXYFloatLayer( System.ComponentModel.IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false ) 
 {
 try
 {
@@ -160,7 +160,7 @@ catch
 }
 }
 
-public DrawXYFloatLayer( int v ) : base( 100 ) 
+public DrawXYFloatLayer( int dummy ) : base( 100 ) 
 {
 try
 {

@@ -147,7 +147,7 @@ protected void _VCL_InitializeDefaults(bool FormInitSection, bool Opened)
 	base._VCL_InitializeDefaults( FormInitSection, true );
 }
 
-public DrawXYLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool __unnamed002) : base(root, FormInitSection, false)
+public DrawXYLayer(System.ComponentModel.IComponent root, bool FormInitSection, bool dummy) : base(root, FormInitSection, false)
 {
 	bool initialized = false;
 	try
@@ -230,7 +230,7 @@ public DrawXYLayer(System.ComponentModel.IComponent root) : base(root)
 	}
 }
 //---------------------------------------------------------------------------
-public DrawXYLayer(int v) : base(100)
+public DrawXYLayer(int dummy) : base(100)
 {
 	bool initialized = false;
 	try

@@ -47,7 +47,7 @@ namespace Ixvotix.VideoLab
 
     		base._VCL_InitializeDefaults( FormInitSection, true );
 		}
-		public GrayScale( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
+		public GrayScale( IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false )
 		{
 			bool initialized = false;
 			try
@@ -134,7 +134,7 @@ namespace Ixvotix.VideoLab
 
 
 		}
-		public GrayScale( int v ) : base ( 100 )
+		public GrayScale( int dummy ) : base ( 100 )
 		{
 			bool initialized = false;
 			try

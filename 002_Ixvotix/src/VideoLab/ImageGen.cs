@@ -99,7 +99,7 @@ namespace Ixvotix.VideoLab
 
     		base._VCL_InitializeDefaults( FormInitSection, true );
 		}
-		public ImageGen( IComponent root, bool FormInitSection, bool __unnamed002 ) : base( root, FormInitSection, false )
+		public ImageGen( IComponent root, bool FormInitSection, bool dummy ) : base( root, FormInitSection, false )
 		{
 			bool initialized = false;
 			try
@@ -186,7 +186,7 @@ namespace Ixvotix.VideoLab
 
 
 		}
-		public ImageGen( int v ) : base ( 100 )
+		public ImageGen( int dummy ) : base ( 100 )
 		{
 			bool initialized = false;
 			try
@@ -218,11 +218,11 @@ namespace Ixvotix.VideoLab
 
 		}
 
-        protected override void Dispose( bool v )
+        protected override void Dispose( bool disposing )
         {
-            if( !v )
+            if( !disposing )
             {
-                base.Dispose( v );
+                base.Dispose( disposing );
                 return;
             }
 

@@ -171,7 +171,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 		base._VCL_InitializeDefaults( FormInitSection, true );
 	}
 
-	public Resize( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool __unnamed002 ) : base( root, FormInitSection, false )
+	public Resize( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool dummy ) : base( root, FormInitSection, false )
 	{
 		try
 		{
@@ -239,7 +239,7 @@ public class Resize : Ixvotix.VideoLab.CommonROISizeFilter
 		}
 	}
 	
-	public Resize( int v ) : base( 100 )
+	public Resize( int dummy ) : base( 100 )
 	{
 		try
 		{

@@ -158,7 +158,7 @@ public class Snapshot : Ixvotix.VideoLab.CommonFilter
 		base._VCL_InitializeDefaults( FormInitSection, true );
 	}
 
-	public Snapshot( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool __unnamed002 ) : base( root, FormInitSection, false )
+	public Snapshot( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool dummy ) : base( root, FormInitSection, false )
 	{
 		try
 		{
@@ -226,7 +226,7 @@ public class Snapshot : Ixvotix.VideoLab.CommonFilter
 		}
 	}
 	
-	public Snapshot( int v ) : base( 100 )
+	public Snapshot( int dummy ) : base( 100 )
 	{
 		try
 		{

@@ -56,7 +56,7 @@ public class WienerFilter : Ixvotix.VideoLab.CommonROIMatrixFilterIntermidiate
 		base._VCL_InitializeDefaults( FormInitSection, true );
 	}
 
-	public WienerFilter( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool __unnamed002 ) : base( root, FormInitSection, false )
+	public WienerFilter( System.ComponentModel.IComponent root, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool FormInitSection, [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.U1)] bool dummy ) : base( root, FormInitSection, false )
 	{
 		try
 		{
@@ -124,7 +124,7 @@ public class WienerFilter : Ixvotix.VideoLab.CommonROIMatrixFilterIntermidiate
 		}
 	}
 	
-	public WienerFilter( int v ) : base( 100 )
+	public WienerFilter( int dummy ) : base( 100 )
 	{
 		try
 		{
