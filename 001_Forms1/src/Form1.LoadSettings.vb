@@ -299,8 +299,7 @@ Partial Public Class Form1
         ' This is reached only when the loop finishes. An exception from any assignment above
         ' leaves the label showing "Sending" in red.
         LoadLBL.Text = "Camera"
-        ' Alpha 255 with all channels at 255 is opaque white.
-        LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+        LoadLBL.BackColor = Color.White
         LoadLBL.Refresh()
 
     End Sub

@@ -75,7 +75,7 @@ Partial Public Class Form1
         ' Only reached after every writer has returned, including those whose frames were skipped
         ' or failed inside send_setting.
         LoadLBL.Text = "Camera"
-        LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+        LoadLBL.BackColor = Color.White
         LoadLBL.Refresh()
 
     End Sub

@@ -167,8 +167,8 @@ Partial Public Class Form1
 
         End If
         LoadLBL.Text = "Camera"
-        ' Opaque white, used as the idle colour of the status label.
-        LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+        ' White is the idle colour of the status label.
+        LoadLBL.BackColor = Color.White
         LoadLBL.Refresh()
     End Sub
 
@@ -255,7 +255,7 @@ Partial Public Class Form1
             CrcBytes(3) = 1
             send_setting()
             LoadLBL.Text = "Camera"
-            LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+            LoadLBL.BackColor = Color.White
             LoadLBL.Refresh()
         Else
 
@@ -375,7 +375,7 @@ Partial Public Class Form1
             send_setting()
 
             LoadLBL.Text = "Camera"
-            LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+            LoadLBL.BackColor = Color.White
             LoadLBL.Refresh()
         Else
 
@@ -525,7 +525,7 @@ Partial Public Class Form1
                 Sleep(500)
 
                 LoadLBL.Text = "Camera"
-                LoadLBL.BackColor = Color.FromArgb(255, 255, 255, 255)
+                LoadLBL.BackColor = Color.White
                 LoadLBL.Refresh()
                 set_form()
             End If
